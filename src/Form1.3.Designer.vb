@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PicNextStage1_1 As PictureBox
+    Friend WithEvents PicNextStage1_2 As PictureBox
+    Friend WithEvents PicZbak5bb As PictureBox
+    Friend WithEvents PicText_GO_1_1 As PictureBox
+    Friend WithEvents PicText_GO_2_1 As PictureBox
+    Friend WithEvents PicText_GO_3_1 As PictureBox
+    Friend WithEvents PicGameOver1_1 As PictureBox
+    Friend WithEvents PicThankYou1_1 As PictureBox
+    Friend WithEvents PicSzak_Hou_1_1 As PictureBox
+    Friend WithEvents PicSzak_Hou_1_2 As PictureBox
+    Friend WithEvents PicSzak_Hou_1_2_Val1_1 As PictureBox
+    Friend WithEvents PicBack2_0_0_Arm1_1 As PictureBox
+    Friend WithEvents PicBack2_0_0_Arm1_2 As PictureBox
+    Friend WithEvents PicText_FBM_0_0 As PictureBox
+    Friend WithEvents PicText_FBM_0_1 As PictureBox
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PicGameOverCg01 As PictureBox
+    Friend WithEvents PlayerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu3ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu4ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu5ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu10ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu15ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu20ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu25ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu50ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu100ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu200ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu300ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu400ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu500ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu1000ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu5000ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu10000ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu50000ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PicJiki1_Blade_C_0_1 As PictureBox
+    Friend WithEvents TimerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer5ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer10ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer15ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer20ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer25ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer30ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer35ToolStripMenuItem As ToolStripMenuItem
+End Class
