@@ -30,14 +30,9 @@ Partial Public Class Form1
     'ボンバー残数
 
     '　キャラクター.自機1_1_Shot1_1_Px,Py,active
-    Public Const ch_Jiki1_1_Shot1_1_MAX As Integer = 70 - 1
 
     '  キャラクター.自機1_1_Shot1_7_Px,Py,Dr,active
     '　　効果発揮フラグ
-    ''' <summary>
-    ''' Loops run from 0 to this value inclusive, giving 80 bomb slots.
-    ''' </summary>
-    Public Const ch_Jiki1_1_Shot1_7_MAX As Integer = 80 - 1
 
     'キャラクター.自機1_1_スペシャル.レイショット2_全方位.レイ1_x, レイ1_y, active(N, b_N)
     'レイ1向きDr, レイ1向きDr2(N, b_N)

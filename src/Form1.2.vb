@@ -69,6 +69,7 @@ Partial Public Class Form1
     Dim m_Jiki_BladeCircle As Integer = 1
     Dim m_Jiki1_1_Tenmetu1_1 As Integer = 0
     Dim m_StaffRoll_On As Integer = 1
+    Dim m_PAI As Double = Math.PI
 
     ''' <summary>
     ''' A VB array bound is the inclusive upper index, so New Integer(69) gives 70 slots, 0 through

@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public ch_StaffRoll1_1_Px As Integer
-    Public ch_StaffRoll1_1_Py As Integer
-    Public ch_StaffRoll1_1_Dx As Integer
-    Public ch_StaffRoll1_1_Dy As Integer
 
     ''' <summary>
     ''' Draws one frame of the credits roll onto CanvasWork and then advances it. The method is

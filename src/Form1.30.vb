@@ -1,12 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public ch_Jiki1_1_Dx As Integer
-    Public ch_Jiki1_1_Dy As Integer
-    Public ch_Jiki1_1_Sx1_1 As Integer
-    Public ch_Jiki1_1_Sx1_2 As Integer
-    Public ch_Jiki1_1_Sy1_1 As Integer
-    Public ch_Jiki1_1_Sy1_2 As Integer
 
     'Windows フォーム デザイナーで必要です。
 

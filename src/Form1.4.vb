@@ -1,19 +1,8 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public AutoPlay_Jiki1_1_Cm As Integer
-    Public AutoPlay_Jiki1_1_Drt1 As Integer
-    Public AutoPlay_Jiki1_1_Dr1 As Double
-    Public AutoPlay_Jiki1_1_Drt2 As Integer
-    Public AutoPlay_Jiki1_1_Dr2 As Double
 
-    Public ch_Jiki1_1_Px As Integer  '座標
-    Public ch_Jiki1_1_Py As Integer
-    Public ch_Jiki1_1_BonBon_Cnt As Integer   'ボンボン処理不能時間
-    Public ch_Jiki1_1_Active As Integer    '1None 2Alive
 
-    Public ch_Jiki1_1_Shot1_1_Py_Ft As Integer 'フォーカスタイプ
-    Public ch_Jiki1_1_Shot1_1_Py_St As Integer 'フォーカスステータス
 
 
 

@@ -3,7 +3,6 @@ Partial Public Class Form1
 
 
 #Region "Jiki1_1"
-    Public ch_Jiki1_1_BonBon As Integer
 #End Region
 
 #Region "Teki1_1_Toujyou1_1"

@@ -1,0 +1,54 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives a shown Form1 the way the program joins it: its Load through Show, keys through its
+''' KeyDown and KeyUp events, time through Timer1's Tick event, and its private state by
+''' reflection.
+''' </summary>
+Module Driver
+    Private Const Any As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Public Function StartForm() As RayBreakerVBG001.Form1
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Dim f As New RayBreakerVBG001.Form1()
+        f.Show()
+        Return f
+    End Function
+
+    Public Function GetValue(ByVal target As Object, ByVal name As String) As Object
+        Dim fi As FieldInfo = target.GetType().GetField(name, Any)
+        If fi IsNot Nothing Then Return fi.GetValue(target)
+        Return target.GetType().GetProperty(name, Any).GetValue(target, Nothing)
+    End Function
+
+    Public Sub SetValue(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, Any).SetValue(target, value)
+    End Sub
+
+    Public Function Item(ByVal f As Form, ByVal name As String) As ToolStripMenuItem
+        Return CType(GetValue(f, name), ToolStripMenuItem)
+    End Function
+
+    Public Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal args As EventArgs)
+        Dim t As Type = target.GetType()
+        Dim mi As MethodInfo = Nothing
+        While mi Is Nothing
+            mi = t.GetMethod(onMethod, Any Or BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        End While
+        mi.Invoke(target, New Object() {args})
+    End Sub
+
+    Public Sub Tick(ByVal f As Form, Optional ByVal count As Integer = 1)
+        Dim timer As Timer = CType(GetValue(f, "Timer1"), Timer)
+        For i As Integer = 1 To count
+            Raise(timer, "OnTick", EventArgs.Empty)
+        Next
+    End Sub
+
+    Public Sub Key(ByVal f As Form, ByVal k As Keys, ByVal down As Boolean)
+        Raise(f, If(down, "OnKeyDown", "OnKeyUp"), New KeyEventArgs(k))
+    End Sub
+End Module
