@@ -380,7 +380,7 @@ Partial Public Class Form1
 
             End If
 
-            ' Successive clicks give shot No 1, 2, 3, 4, 4, then the Shot1_7 type at count 6.
+            ' Successive clicks give shot No 1, 2, 3, 4, 5, then the Shot1_7 type at count 6.
             ' Count 7 or more returns to No 1 and resets the counter, so the next click gives No 1
             ' again.
             If Click_Shot_No = 0 Then
@@ -431,7 +431,7 @@ Partial Public Class Form1
             If Click_Shot_No = 5 Then
 
                 ch_Jiki1_1_Shot1_1_Py_Ft = 1
-                ch_Jiki1_1_Shot1_1_No = 4
+                ch_Jiki1_1_Shot1_1_No = 5
                 ch_Jiki1_1_Shot1_7_Py_Ft = 0
                 ch_Jiki1_1_Shot1_7_No = 0
 
@@ -496,7 +496,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub AutoPlay3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoPlay3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoPlay3ToolStripMenuItem.Click
 
         If AutoPlay3ToolStripMenuItem.Checked = True Then m_AutoPlay_On = 3
 
@@ -506,7 +506,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub AutoPlayOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoPlayOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoPlayOffToolStripMenuItem.Click
 
         If AutoPlayOffToolStripMenuItem.Checked = True Then m_AutoPlay_On = 0
 

@@ -294,7 +294,7 @@ Partial Public Class Form1
         InitTeki1_1_54_St2_V4_Val0_0_0()
         InitTeki1_1_54_St3_V4_Val0_0_0()
         InitTeki1_1_54_St3_V4_Val1_0_0()
-        InitTeki1_1_54_St3_V100_En_Val0_0_1()
+        InitTeki1_1_54_St3_V100_En_Val0_0_0()
         InitTeki1_1_54_St3_V100_En_Val0_0_1()
 
         ' アイテム1_1 アイテム1_1データ初期化

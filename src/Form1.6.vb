@@ -40,9 +40,8 @@ Partial Public Class Form1
                         End If
                     End If
                     If j = 54 Then
-                        ' Enemies 54 and 55 take shot hits only at y 360 or more. Between 190 and
-                        ' 360 shots pass through them.
-                        If ch_Teki1_1_Py(j) >= 360 And (ch_Jiki1_1_Shot1_7_Px(i) + 30) >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_7_Px(i) <= (ch_Teki1_1_Px(j) + 30) And (ch_Jiki1_1_Shot1_7_Py(i) + 30) >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_7_Py(i) <= (ch_Teki1_1_Py(j) + 60) Then
+                        ' Enemy 54 takes shot hits from y 160, enemy 55 only from y 360.
+                        If ch_Teki1_1_Py(j) >= 160 And (ch_Jiki1_1_Shot1_7_Px(i) + 30) >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_7_Px(i) <= (ch_Teki1_1_Px(j) + 30) And (ch_Jiki1_1_Shot1_7_Py(i) + 30) >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_7_Py(i) <= (ch_Teki1_1_Py(j) + 60) Then
                             If m_Laser_On = 0 Then
                                 ' Before m_GameTime 3200 a hit on enemy 54 still absorbs the shot
                                 ' but never destroys it.

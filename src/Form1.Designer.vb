@@ -1413,6 +1413,7 @@ Partial Class Form1
         ' 
         ' BgmToolStripMenuItem
         ' 
+        BgmToolStripMenuItem.Checked = True
         BgmToolStripMenuItem.CheckOnClick = True
         BgmToolStripMenuItem.Name = "BgmToolStripMenuItem"
         BgmToolStripMenuItem.Size = New Size(152, 26)
@@ -1427,6 +1428,7 @@ Partial Class Form1
         ' 
         ' DToolStripMenuItem
         ' 
+        DToolStripMenuItem.Checked = True
         DToolStripMenuItem.CheckOnClick = True
         DToolStripMenuItem.Name = "DToolStripMenuItem"
         DToolStripMenuItem.Size = New Size(152, 26)
@@ -1441,6 +1443,7 @@ Partial Class Form1
         ' 
         ' StaffRollToolStripMenuItem
         ' 
+        StaffRollToolStripMenuItem.Checked = True
         StaffRollToolStripMenuItem.CheckOnClick = True
         StaffRollToolStripMenuItem.Name = "StaffRollToolStripMenuItem"
         StaffRollToolStripMenuItem.Size = New Size(152, 26)
@@ -1455,6 +1458,7 @@ Partial Class Form1
         ' 
         ' LockMarkToolStripMenuItem
         ' 
+        LockMarkToolStripMenuItem.Checked = True
         LockMarkToolStripMenuItem.CheckOnClick = True
         LockMarkToolStripMenuItem.Name = "LockMarkToolStripMenuItem"
         LockMarkToolStripMenuItem.Size = New Size(180, 26)
@@ -1462,6 +1466,7 @@ Partial Class Form1
         ' 
         ' LockLaserToolStripMenuItem
         ' 
+        LockLaserToolStripMenuItem.Checked = True
         LockLaserToolStripMenuItem.CheckOnClick = True
         LockLaserToolStripMenuItem.Name = "LockLaserToolStripMenuItem"
         LockLaserToolStripMenuItem.Size = New Size(180, 26)
@@ -1469,6 +1474,7 @@ Partial Class Form1
         ' 
         ' BladeCircleToolStripMenuItem
         ' 
+        BladeCircleToolStripMenuItem.Checked = True
         BladeCircleToolStripMenuItem.CheckOnClick = True
         BladeCircleToolStripMenuItem.Name = "BladeCircleToolStripMenuItem"
         BladeCircleToolStripMenuItem.Size = New Size(180, 26)
@@ -1476,6 +1482,7 @@ Partial Class Form1
         ' 
         ' SpeedUpToolStripMenuItem
         ' 
+        SpeedUpToolStripMenuItem.Checked = True
         SpeedUpToolStripMenuItem.CheckOnClick = True
         SpeedUpToolStripMenuItem.Name = "SpeedUpToolStripMenuItem"
         SpeedUpToolStripMenuItem.Size = New Size(180, 26)

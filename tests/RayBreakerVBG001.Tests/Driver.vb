@@ -17,6 +17,13 @@ Module Driver
         Return f
     End Function
 
+    ''' <summary>A shown Form1 after the title's 200 ticks, at the start of stage 1.</summary>
+    Public Function StartStageOne() As RayBreakerVBG001.Form1
+        Dim f = StartForm()
+        Tick(f, 200)
+        Return f
+    End Function
+
     Public Function GetValue(ByVal target As Object, ByVal name As String) As Object
         Dim fi As FieldInfo = target.GetType().GetField(name, Any)
         If fi IsNot Nothing Then Return fi.GetValue(target)
@@ -25,6 +32,14 @@ Module Driver
 
     Public Sub SetValue(ByVal target As Object, ByVal name As String, ByVal value As Object)
         target.GetType().GetField(name, Any).SetValue(target, value)
+    End Sub
+
+    Public Function IntOf(ByVal target As Object, ByVal name As String) As Integer
+        Return CInt(GetValue(target, name))
+    End Function
+
+    Public Sub SetElement(ByVal target As Object, ByVal name As String, ByVal index As Integer, ByVal value As Object)
+        CType(GetValue(target, name), Array).SetValue(value, index)
     End Sub
 
     Public Function Item(ByVal f As Form, ByVal name As String) As ToolStripMenuItem
