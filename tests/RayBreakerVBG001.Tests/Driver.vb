@@ -4,8 +4,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Drives a shown Form1 the way the program joins it: its Load through Show, keys through its
-''' KeyDown and KeyUp events, time through Timer1's Tick event, and its private state by
-''' reflection.
+''' KeyDown and KeyUp events, the mouse through PicOnScreen1's events, menu items through
+''' PerformClick, time through Timer1's Tick event, and its private state by reflection.
 ''' </summary>
 Module Driver
     Private Const Any As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
@@ -17,10 +17,10 @@ Module Driver
         Return f
     End Function
 
-    ''' <summary>A shown Form1 after the title's 200 ticks, at the start of stage 1.</summary>
+    ''' <summary>A shown Form1 after the title's 200 ticks and the tick that sets up stage 1.</summary>
     Public Function StartStageOne() As RayBreakerVBG001.Form1
         Dim f = StartForm()
-        Tick(f, 200)
+        Tick(f, 201)
         Return f
     End Function
 
@@ -38,15 +38,32 @@ Module Driver
         Return CInt(GetValue(target, name))
     End Function
 
-    Public Sub SetElement(ByVal target As Object, ByVal name As String, ByVal index As Integer, ByVal value As Object)
-        CType(GetValue(target, name), Array).SetValue(value, index)
+    Public Function ElementOf(ByVal target As Object, ByVal name As String, ByVal ParamArray indices() As Integer) As Integer
+        Return CInt(CType(GetValue(target, name), Array).GetValue(indices))
+    End Function
+
+    Public Sub SetElement(ByVal target As Object, ByVal name As String, ByVal value As Object, ByVal ParamArray indices() As Integer)
+        CType(GetValue(target, name), Array).SetValue(value, indices)
     End Sub
 
     Public Function Item(ByVal f As Form, ByVal name As String) As ToolStripMenuItem
         Return CType(GetValue(f, name), ToolStripMenuItem)
     End Function
 
-    Public Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal args As EventArgs)
+    ''' <summary>The items of one submenu of the right-click menu, such as "TimerToolStripMenuItem".</summary>
+    Public Function SubItems(ByVal f As Form, ByVal parentName As String) As ToolStripMenuItem()
+        Return Item(f, parentName).DropDownItems.OfType(Of ToolStripMenuItem)().ToArray()
+    End Function
+
+    ''' <summary>Clicks the item and checks that it alone of its submenu is checked.</summary>
+    Public Sub Choose(ByVal choice As ToolStripMenuItem)
+        choice.PerformClick()
+        For Each other In CType(choice.OwnerItem, ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem)()
+            Assert.True(other.Checked = (other Is choice), choice.Text & " / " & other.Text)
+        Next
+    End Sub
+
+    Public Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal args As Object)
         Dim t As Type = target.GetType()
         Dim mi As MethodInfo = Nothing
         While mi Is Nothing
