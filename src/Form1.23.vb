@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-
     ''' <summary>
     ''' Draws one frame of the credits roll onto CanvasWork and then advances it. The method is
     ''' meant to be called once per game frame, because the scroll speed is counted per call.

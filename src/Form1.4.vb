@@ -1,11 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-
-
-
-
-
     ''' <summary>
     ''' Moves up to 65 debris particles (slots 0-64), so the arrays need at least 65 elements. While
     ''' BonBon_Cnt is 10 to 40 and Active is 2 or more, every free slot respawns on each call.
