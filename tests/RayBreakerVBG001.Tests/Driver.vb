@@ -42,6 +42,11 @@ Module Driver
         Return CInt(CType(GetValue(target, name), Array).GetValue(indices))
     End Function
 
+    ''' <summary>Whether any slot of an Active array, of one or two dimensions, holds 1.</summary>
+    Public Function AnyActive(ByVal target As Object, ByVal name As String) As Boolean
+        Return CType(GetValue(target, name), Array).Cast(Of Integer)().Contains(1)
+    End Function
+
     Public Sub SetElement(ByVal target As Object, ByVal name As String, ByVal value As Object, ByVal ParamArray indices() As Integer)
         CType(GetValue(target, name), Array).SetValue(value, indices)
     End Sub

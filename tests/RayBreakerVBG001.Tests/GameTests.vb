@@ -1,8 +1,4 @@
 Public Class GameTests
-    Private Shared Function AnyActive(ByVal f As Form, ByVal name As String) As Boolean
-        Return CType(GetValue(f, name), Array).Cast(Of Integer)().Contains(1)
-    End Function
-
     <Fact>
     Public Sub StagesRunWithEnemiesThenTheEndingThenTheTitle()
         Using f = StartStageOne()

@@ -47,7 +47,7 @@ Public Class KeyTests
             Key(f, Keys.Space, False)
             Key(f, Keys.B, True)
             Tick(f, 5)
-            Assert.Contains(1, CType(GetValue(f, "ch_Jiki1_1_Shot1_7_Active"), Integer()))
+            Assert.True(AnyActive(f, "ch_Jiki1_1_Shot1_7_Active"))
             Key(f, Keys.B, False)
             Assert.Equal(0, IntOf(f, "ch_Jiki1_1_Shot1_7_Py_Ft"))
         End Using

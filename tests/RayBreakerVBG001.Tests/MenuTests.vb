@@ -45,13 +45,13 @@ Public Class MenuTests
         Using f = StartStageOne()
             Key(f, Keys.Space, True)
             Tick(f, 50)
-            Assert.Contains(1, CType(GetValue(f, "ch_Jiki1_1_Shot1_1_Active"), Integer()))
+            Assert.True(AnyActive(f, "ch_Jiki1_1_Shot1_1_Active"))
             SetElement(f, "ch_Teki1_1_54_St3_V100_En_Val0_0_0_active", 1, 5)
             SetElement(f, "ch_Teki1_1_54_St3_V100_En_Val0_0_1_active", 1, 5)
             Choose(Item(f, "Stage3ToolStripMenuItem"))
             Assert.Equal(3, IntOf(f, "m_Back_No"))
             Assert.Equal(0, IntOf(f, "m_GameTime"))
-            Assert.DoesNotContain(1, CType(GetValue(f, "ch_Jiki1_1_Shot1_1_Active"), Integer()))
+            Assert.False(AnyActive(f, "ch_Jiki1_1_Shot1_1_Active"))
             Assert.Equal(0, ElementOf(f, "ch_Teki1_1_54_St3_V100_En_Val0_0_0_active", 5))
             Assert.Equal(0, ElementOf(f, "ch_Teki1_1_54_St3_V100_En_Val0_0_1_active", 5))
             Assert.Equal(-5550, IntOf(f, "ch_Jiki1_1_Px"))
@@ -104,7 +104,7 @@ Public Class MenuTests
             Next
             Choose(items(3))
             Tick(f, 10)
-            Assert.Contains(1, CType(GetValue(f, "ch_Jiki1_1_Shot1_7_Active"), Integer()))
+            Assert.True(AnyActive(f, "ch_Jiki1_1_Shot1_7_Active"))
         End Using
     End Sub
 
