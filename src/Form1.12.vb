@@ -267,15 +267,15 @@ Partial Public Class Form1
 
             If ((m_Back_No = 1) Or (m_Back_No = 2) Or (m_Back_No = 3)) Then
 
-                ' This enemy fires from 120 px left of its Px+10 point, and enemies 28-53 fire
-                ' from 30 px left. The _0_1 routines use the same offsets to the right.
+                ' This enemy fires from 120 px left of its Px+10 point, and enemies 28-53 and 55
+                ' fire from 30 px left. The _0_1 routines use the same offsets to the right.
                 If (Kazu0 = 54) Then
 
                     ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 - 120))
                     ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
 
 
-                ElseIf (Kazu0 >= 28 And Kazu0 <= 53) Then
+                ElseIf (Kazu0 >= 28 And Kazu0 <= 55) Then
                     ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 - 30))
                     ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
                 End If
@@ -419,7 +419,7 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
 
 
-                ElseIf (Kazu0 >= 28 And Kazu0 <= 53) Then
+                ElseIf (Kazu0 >= 28 And Kazu0 <= 55) Then
                     ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 + 30))
                     ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
                 End If
