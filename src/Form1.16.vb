@@ -407,11 +407,13 @@ Partial Public Class Form1
             If m_Back_Object_Level >= 0 Then
                 If m_Back_No = 1 Then '背景
                     If m_GameTime >= 201 And m_GameTime <= 400 Then '一定
-                        ' (B270 - 178) \ 2 centres the 178-pixel-wide arm across B270.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120, 178, 598)
-                        ' The base image is 300 tall and drawn at B480 - 220, so its lowest 80
-                        ' pixels fall below B480.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80, B270, 300)
+                        Using gBack As Graphics = Graphics.FromImage(CanvasWork)
+                            ' (B270 - 178) \ 2 centres the 178-pixel-wide arm across B270.
+                            gBack.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120, 178, 598)
+                            ' The base image is 300 tall and drawn at B480 - 220, so its lowest 80
+                            ' pixels fall below B480.
+                            gBack.DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80, B270, 300)
+                        End Using
                         '
                         Dim MyMatrix25 As New System.Drawing.Drawing2D.Matrix()
                         ' The pivot is the bottom centre of the side arm: its left edge + 89 (half
@@ -423,16 +425,22 @@ Partial Public Class Form1
                         Dim g25 As Graphics = Graphics.FromImage(CanvasWork)
                         g25.Transform = MyMatrix25
                         g25.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 - 220, 0, 178, 598)
+                        g25.Dispose()
+                        MyMatrix25.Dispose()
                         '
                         Dim MyMatrix26 As New System.Drawing.Drawing2D.Matrix()
                         MyMatrix26.RotateAt(-20.0F, New Point((B270 - 178) / 2 + 220 + 89, 598))
                         Dim g26 As Graphics = Graphics.FromImage(CanvasWork)
                         g26.Transform = MyMatrix26
                         g26.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 + 220, 0, 178, 598)
+                        g26.Dispose()
+                        MyMatrix26.Dispose()
                     End If
                     If m_GameTime >= 401 And m_GameTime <= 450 Then '一定
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120, 178, 598)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80, B270, 300)
+                        Using gBack As Graphics = Graphics.FromImage(CanvasWork)
+                            gBack.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120, 178, 598)
+                            gBack.DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80, B270, 300)
+                        End Using
                         '
                         Dim MyMatrix25 As New System.Drawing.Drawing2D.Matrix()
                         ' The angles swing one degree per frame. The left arm goes from 20 at time
@@ -441,19 +449,25 @@ Partial Public Class Form1
                         Dim g25 As Graphics = Graphics.FromImage(CanvasWork)
                         g25.Transform = MyMatrix25
                         g25.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 - 220, 0, 178, 598)
+                        g25.Dispose()
+                        MyMatrix25.Dispose()
                         '
                         Dim MyMatrix26 As New System.Drawing.Drawing2D.Matrix()
                         MyMatrix26.RotateAt(-20 + (m_GameTime - 401), New Point((B270 - 178) / 2 + 220 + 89, 598))
                         Dim g26 As Graphics = Graphics.FromImage(CanvasWork)
                         g26.Transform = MyMatrix26
                         g26.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 + 220, 0, 178, 598)
+                        g26.Dispose()
+                        MyMatrix26.Dispose()
                     End If
                     If m_GameTime >= 451 And m_GameTime <= 700 Then '一定
                         ' From time 451 everything slides down 4 pixels per frame, 996 pixels by
                         ' time 700. The side-arm pivots move with it, so the arms keep their
                         ' angle.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120 + 4 * (m_GameTime - 451), 178, 598)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80 + 4 * (m_GameTime - 451), B270, 300)
+                        Using gBack As Graphics = Graphics.FromImage(CanvasWork)
+                            gBack.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2, 120 + 4 * (m_GameTime - 451), 178, 598)
+                            gBack.DrawImage(PicBack3_0_0.Image, 0, B480 - 300 + 80 + 4 * (m_GameTime - 451), B270, 300)
+                        End Using
 
                         Dim MyMatrix27 As New System.Drawing.Drawing2D.Matrix()
                         ' The angles are fixed at -30 and 30, one degree past where the swing
@@ -462,12 +476,16 @@ Partial Public Class Form1
                         Dim g27 As Graphics = Graphics.FromImage(CanvasWork)
                         g27.Transform = MyMatrix27
                         g27.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 - 220, 0 + 4 * (m_GameTime - 451), 178, 598)
+                        g27.Dispose()
+                        MyMatrix27.Dispose()
 
                         Dim MyMatrix28 As New System.Drawing.Drawing2D.Matrix()
                         MyMatrix28.RotateAt(30, New Point((B270 - 178) / 2 + 220 + 89, 4 * (m_GameTime - 451) + 598))
                         Dim g28 As Graphics = Graphics.FromImage(CanvasWork)
                         g28.Transform = MyMatrix28
                         g28.DrawImage(PicBack2_0_0_Arm1_1.Image, (B270 - 178) \ 2 + 220, 0 + 4 * (m_GameTime - 451), 178, 598)
+                        g28.Dispose()
+                        MyMatrix28.Dispose()
 
                     End If
 
