@@ -25,6 +25,7 @@ Partial Public Class Form1
                     If m_GameTime >= 201 And m_GameTime <= 250 Then
                         With Graphics.FromImage(CanvasWork)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, CInt((B270 - 114) / 2), B480 - 300 + 80 + 114, 114, 68)
+                            .Dispose()
                         End With
                     End If
                     ' Phase 2 (251–300) splits the source into two 57-px halves that slide 1 px
@@ -33,6 +34,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 - (m_GameTime - 251)), B480 - 300 + 80 + 114), New Size(57, 68)), New Rectangle(New Point(0, 0), New Size(57, 68)), GraphicsUnit.Pixel)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 + 57 + (m_GameTime - 251)), B480 - 300 + 80 + 114), New Size(57, 68)), New Rectangle(New Point(57, 0), New Size(57, 68)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                     ' Phase 3 (301–450) holds both halves open, 50 px to each side.
@@ -40,6 +42,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 - 50), B480 - 300 + 80 + 114), New Size(57, 68)), New Rectangle(New Point(0, 0), New Size(57, 68)), GraphicsUnit.Pixel)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 + 57 + 50), B480 - 300 + 80 + 114), New Size(57, 68)), New Rectangle(New Point(57, 0), New Size(57, 68)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                     ' Phase 4 (451–700) drops the open halves 4 px per tick. By tick 700 they are
@@ -48,6 +51,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 - 50), B480 - 300 + 80 + 114 + 4 * (m_GameTime - 451)), New Size(57, 68)), New Rectangle(New Point(0, 0), New Size(57, 68)), GraphicsUnit.Pixel)
                             .DrawImage(PicBack2_0_0_Arm1_2.Image, New Rectangle(New Point(CInt((B270 - 114) / 2 + 57 + 50), B480 - 300 + 80 + 114 + 4 * (m_GameTime - 451)), New Size(57, 68)), New Rectangle(New Point(57, 0), New Size(57, 68)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -75,6 +79,7 @@ Partial Public Class Form1
                         .DrawImage(PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - B480, B270, B480)
                         .DrawImage(PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, B270, B480)
 
+                        .Dispose()
                     End With
                 End If
 
@@ -89,6 +94,7 @@ Partial Public Class Form1
 
                         Draw_Back0_0_0_Tuuro_St1(CanvasWork)
 
+                        .Dispose()
                     End With
                 End If
 
@@ -105,6 +111,7 @@ Partial Public Class Form1
                         .DrawImage(PicBack3_0_0.Image, ch_Back2_0_0_Px, ch_Back2_0_0_Py, B270, 300)
                         .DrawImage(PicBack3_0_0.Image, ch_Back2_0_0_Px, ch_Back2_0_0_Py + B480, B270, 300)
 
+                        .Dispose()
                     End With
                 End If
 
@@ -117,6 +124,7 @@ Partial Public Class Form1
                         .DrawImage(PicBack1_0_0.Image, ch_Back2_0_0_Px, ch_Back2_0_0_Py - B480, B270, B480)
                         .DrawImage(PicBack1_0_0.Image, ch_Back2_0_0_Px, ch_Back2_0_0_Py, B270, B480)
                         Draw_Teki1_1_1_Hou1_1_1(CanvasWork)
+                        .Dispose()
                     End With
                 End If
 
@@ -153,11 +161,13 @@ Partial Public Class Form1
                         ' 16 * BkfCnt1_1, so a BkfCnt1_1 of 2 gives 40 px.
                         .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
                         .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 Else
                     With Graphics.FromImage(CanvasWork)
                         .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
                         .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
 
                 End If
@@ -177,6 +187,7 @@ Partial Public Class Form1
                         ' 30*Acn.
                         .DrawImage(PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New Size(30 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(30 * ch_Jiki1_1_Acn, 0), New Size(30, 60)), GraphicsUnit.Pixel)
                         .DrawImage(PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New Size(30 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 30 * ch_Jiki1_1_Acn, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 Else
                     With Graphics.FromImage(CanvasWork)
@@ -184,6 +195,7 @@ Partial Public Class Form1
                         .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
                         ' The single-piece ship reads 60x60 cells at 60*Acn.
                         .DrawImage(PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 5), New Size(60, 60)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(60, 60)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
             End If
@@ -235,21 +247,25 @@ Partial Public Class Form1
                                 ' Source cells in PicZbak5bb are 80x80 at x = 80, 160, 240 and
                                 ' 400, scaled down to the slot's size.
                                 .DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
                         End If
                         If i >= 16 And i <= 31 Then
                             With Graphics.FromImage(CanvasWork)
                                 .DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
                         End If
                         If i >= 32 And i <= 47 Then
                             With Graphics.FromImage(CanvasWork)
                                 .DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
                         End If
                         If i >= 48 And i <= 64 Then
                             With Graphics.FromImage(CanvasWork)
                                 .DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
                         End If
 
@@ -328,6 +344,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             With Graphics.FromImage(CanvasWork)
                                 .DrawImage(PicFlhst1.Image, ch_Jiki1_1_Px - 10, ch_Jiki1_1_Py - 28, 70, 36)
+                                .Dispose()
                             End With
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
@@ -376,6 +393,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             With Graphics.FromImage(CanvasWork)
                                 .DrawImage(PicFlwst1.Image, ch_Jiki1_1_Px - 10, ch_Jiki1_1_Py - 28, 70, 36)
+                                .Dispose()
                             End With
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
@@ -402,6 +420,8 @@ Partial Public Class Form1
                         Next j
                     End If
 
+                    g.Dispose()
+                    MyMatrix.Dispose()
                 End If
 
             End If
