@@ -128,6 +128,8 @@ Partial Public Class Form1
                             End If
                         Next j
                     End If
+                    g_Ch.Dispose()
+                    matrix_Ch.Dispose()
 
                 End If
             End If
@@ -156,6 +158,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygr_s.Image _
                                         , ch_Jiki1_1_Stb1_1_Shot1_1_Px(b_N, n, an) - 2 - an, ch_Jiki1_1_Stb1_1_Shot1_1_Py(b_N, n, an) - 2 - an _
                                         , 4 + 2 * an, 4 + 2 * an)
+                            g.Dispose()
 
                         End If
                     Next an
@@ -184,6 +187,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygr_s.Image _
                                         , ch_Jiki1_1_Stb1_1_Shot1_7_Px(b_N, n, an) - 2 - an, ch_Jiki1_1_Stb1_1_Shot1_7_Py(b_N, n, an) - 2 - an _
                                         , 4 + 2 * an, 4 + 2 * an)
+                            g.Dispose()
                         End If
                     Next an
                 Next n
@@ -235,6 +239,8 @@ Partial Public Class Form1
                                     g_Ch.DrawImage(PicJ_L_1_1.Image _
                                                     , CInt(sp_bl_1y_Ray2_ww1_x(b_N, N) - 4), CInt(sp_bl_1y_Ray2_ww1_y(b_N, N) - 20) _
                                                     , 8, 40)
+                                    g_Ch.Dispose()
+                                    matrix_Ch.Dispose()
                                 End If
 
                                 '2_b_Nの場合
@@ -246,6 +252,8 @@ Partial Public Class Form1
                                     Dim g_Ch As Graphics
                                     g_Ch = Graphics.FromImage(CanvasWork)
                                     g_Ch.Transform = matrix_Ch
+                                    g_Ch.Dispose()
+                                    matrix_Ch.Dispose()
 
                                 End If
 
@@ -258,6 +266,8 @@ Partial Public Class Form1
                                     Dim g_Ch As Graphics
                                     g_Ch = Graphics.FromImage(CanvasWork)
                                     g_Ch.Transform = matrix_Ch
+                                    g_Ch.Dispose()
+                                    matrix_Ch.Dispose()
 
                                 End If
                             End If
@@ -288,6 +298,7 @@ Partial Public Class Form1
                                         g.DrawImage(PicMyshot1ygb.Image _
                                                         , ch_Jiki1_1_Stb1_1_RayShot1_1_Px(b_N, N, c) - c, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(b_N, N, c) - c _
                                                         , 2 * c, 2 * c)
+                                        g.Dispose()
                                     End If
                                     If (m_Jiki_No = 2) Then
                                         Dim g As Graphics
@@ -295,6 +306,7 @@ Partial Public Class Form1
                                         g.DrawImage(PicMyshot1yg.Image _
                                                         , ch_Jiki1_1_Stb1_1_RayShot1_1_Px(b_N, N, c) - c, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(b_N, N, c) - c _
                                                         , 2 * c, 2 * c)
+                                        g.Dispose()
                                     End If
                                     If (m_Jiki_No = 3) Then
                                         Dim g As Graphics
@@ -302,6 +314,7 @@ Partial Public Class Form1
                                         g.DrawImage(PicMyshot1ygy.Image _
                                                         , ch_Jiki1_1_Stb1_1_RayShot1_1_Px(b_N, N, c) - c, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(b_N, N, c) - c _
                                                         , 2 * c, 2 * c)
+                                        g.Dispose()
                                     End If
                                 End If
                             End If
@@ -346,6 +359,8 @@ Partial Public Class Form1
                                                             , CInt(ch_Jiki1_1_Lock1_1_y(n) - 1.5 * ch_Jiki1_1_Lock1_1_cn(n) + 1.5 * ch_Teki1_1_BonBon_Cnt(n)) _
                                                             , 3 * ch_Jiki1_1_Lock1_1_cn(n) - 3 * ch_Teki1_1_BonBon_Cnt(n) _
                                                             , 3 * ch_Jiki1_1_Lock1_1_cn(n) - 3 * ch_Teki1_1_BonBon_Cnt(n))
+                                g_LockChar.Dispose()
+                                matrix_LockChar.Dispose()
 
                             Else
                                 'ロック中カーソル
@@ -357,6 +372,7 @@ Partial Public Class Form1
                                                             , CInt(ch_Jiki1_1_Lock1_1_y(n) - 1.5 * ch_Jiki1_1_Lock1_1_cn(n) + 1.5 * ch_Teki1_1_BonBon_Cnt(n)) _
                                                             , 3 * ch_Jiki1_1_Lock1_1_cn(n) - 3 * ch_Teki1_1_BonBon_Cnt(n) _
                                                             , 3 * ch_Jiki1_1_Lock1_1_cn(n) - 3 * ch_Teki1_1_BonBon_Cnt(n))
+                                g_LockChar.Dispose()
 
                             End If
 
@@ -384,6 +400,7 @@ Partial Public Class Form1
                 g_Ch.DrawImage(PicLockPanel1_2.Image _
                            , CInt(ch_Jiki1_1_Px + 25 - 1.5 * (m_GameTime - 301)), CInt(ch_Jiki1_1_Py - 130 - 1.2 * (m_GameTime - 301)) _
                            , 3 * (m_GameTime - 301), CInt(2.4 * (m_GameTime - 301)))
+                g_Ch.Dispose()
 
             End If
 
@@ -396,6 +413,7 @@ Partial Public Class Form1
                 g_Ch.DrawImage(PicLockPanel1_2.Image _
                            , ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 260 _
                            , 300, 240)
+                g_Ch.Dispose()
             End If
             If (m_GameTime >= 3801 And m_GameTime <= 3900) Then
 
@@ -406,6 +424,7 @@ Partial Public Class Form1
                 g_Ch.DrawImage(PicLockPanel1_2.Image _
                            , CInt(ch_Jiki1_1_Px - 125 + 1.5 * (m_GameTime - 3801)), CInt(ch_Jiki1_1_Py - 260 + 1.2 * (m_GameTime - 3801)) _
                            , 300 - 3 * (m_GameTime - 3801), CInt(240 - 2.4 * (m_GameTime - 3801)))
+                g_Ch.Dispose()
             End If
 
         End If
@@ -437,6 +456,8 @@ Partial Public Class Form1
                         g_Ch.DrawImage(PicJiki1_Blade_C_0_1.Image _
                                     , ch_Jiki1_1_Px - 45, ch_Jiki1_1_Py - 220 _
                                     , 140, 220)
+                        g_Ch.Dispose()
+                        matrix_Ch.Dispose()
 
                     End If
 
@@ -474,6 +495,10 @@ Partial Public Class Form1
                         g_Ch2.DrawImage(PicJiki1_Blade_C_0_1.Image _
                                     , ch_Jiki1_1_Px - 45, ch_Jiki1_1_Py - 220 _
                                     , 140, 220)
+                        g_Ch.Dispose()
+                        matrix_Ch.Dispose()
+                        g_Ch2.Dispose()
+                        matrix_Ch2.Dispose()
 
                     End If
 
@@ -534,6 +559,14 @@ Partial Public Class Form1
                         g_Ch4.DrawImage(PicJiki1_Blade_C_0_1.Image _
                                     , ch_Jiki1_1_Px - 45, ch_Jiki1_1_Py - 220 _
                                     , 140, 220)
+                        g_Ch.Dispose()
+                        matrix_Ch.Dispose()
+                        g_Ch2.Dispose()
+                        matrix_Ch2.Dispose()
+                        g_Ch3.Dispose()
+                        matrix_Ch3.Dispose()
+                        g_Ch4.Dispose()
+                        matrix_Ch4.Dispose()
 
                     End If
 
