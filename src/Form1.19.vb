@@ -40,6 +40,7 @@ Partial Public Class Form1
                         g6.Transform = myMatrix6
 
                         g6.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 113), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g6.Dispose()
 
                         Dim myMatrix7 As New Drawing2D.Matrix
                         myMatrix7.RotateAt(-10, New Drawing.Point(CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113 + 15), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14))
@@ -48,6 +49,7 @@ Partial Public Class Form1
                         g7.Transform = myMatrix7
 
                         g7.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g7.Dispose()
 
                         g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 13), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 116, 30, 16 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
@@ -60,6 +62,7 @@ Partial Public Class Form1
                         ' The body is drawn last so it covers the inner ends of the parts. Drawing
                         ' it earlier would put the parts on top of it.
                         g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205, ch_Teki1_1_Toujyou_Py(i) - 165, 440, 360)
+                        g5.Dispose()
 
                     End If
                     If i = 1 Then
@@ -85,6 +88,7 @@ Partial Public Class Form1
                         ' This body is 20 pixels taller and starts 10 pixels higher than the first
                         ' boss's body.
                         g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205, ch_Teki1_1_Toujyou_Py(i) - 175, 440, 380)
+                        g5.Dispose()
 
                     End If
                     If i = 2 Then
@@ -119,6 +123,7 @@ Partial Public Class Form1
                         g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205, ch_Teki1_1_Toujyou_Py(i) - 175, 440, 380)
+                        g5.Dispose()
 
                     End If
 
@@ -184,6 +189,7 @@ Partial Public Class Form1
                             ' pivot is Px+15, Py+5, the point where the shots start.
                             myMatrix5.RotateAt(-4 * ch_Teki1_1_Rot1_2(i), New Drawing.Point(ch_Teki1_1_Px(i) - 45 + 60, ch_Teki1_1_Py(i) - 45 + 50))
 
+                            g5.Dispose()
                             g5 = Graphics.FromImage(CanvasWork)
                             g5.Transform = myMatrix5
 
@@ -200,6 +206,7 @@ Partial Public Class Form1
 
                             ' The barrel is drawn after the shots so it covers where they start.
                             g5.DrawImage(Me.PicSzak_Hou_1_2.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                            g5.Dispose()
 
                         End If
                     End If
@@ -229,6 +236,7 @@ Partial Public Class Form1
                             Dim myMatrix5 As New Drawing2D.Matrix
                             myMatrix5.RotateAt(4 * ch_Teki1_1_Rot1_2(i), New Drawing.Point(ch_Teki1_1_Px(i) - 45 + 60, ch_Teki1_1_Py(i) - 45 + 50))
 
+                            g5.Dispose()
                             g5 = Graphics.FromImage(CanvasWork)
                             g5.Transform = myMatrix5
 
@@ -239,6 +247,7 @@ Partial Public Class Form1
                             Next B
 
                             g5.DrawImage(Me.PicSzak_Hou_1_2.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                            g5.Dispose()
 
                         End If
                     End If
