@@ -25,16 +25,24 @@ Partial Public Class Form1
                             ' shrinks the cell at x 160 to 40x40 at (x-20, y-20). The offset is
                             ' always half the size, so every band stays centred on (x, y).
                             If (j >= 0 And j <= 15) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                    g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                End Using
                             End If
                             If (j >= 16 And j <= 31) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                    g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                End Using
                             End If
                             If (j >= 32 And j <= 47) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                    g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                End Using
                             End If
                             If (j >= 48 And j <= 64) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(320, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                    g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(320, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                End Using
                             End If
                         End If
                     End If
@@ -91,7 +99,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal501.Image, New Rectangle(New Point(ch_Teki1_1_V6_Val0_0_0_x(i, j) + 1, ch_Teki1_1_V6_Val0_0_0_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V6_Val0_0_0_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
                     End If
                 End If
@@ -130,7 +140,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal504.Image, New Rectangle(New Point(ch_Teki1_1_V4_Val0_0_0_x(i, j) + 1, ch_Teki1_1_V4_Val0_0_0_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V4_Val0_0_0_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
                     End If
                 End If
@@ -168,7 +180,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal504.Image, New Rectangle(New Point(ch_Teki1_1_V4_Val0_0_1_x(i, j) + 1, ch_Teki1_1_V4_Val0_0_1_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V4_Val0_0_1_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
                     End If
                 End If
@@ -203,7 +217,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal1.Image, New Rectangle(New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) - 3, ch_Teki1_1_V8_1_Val0_0_0_y(i, j) - 3), New Size(16, 16)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                     End If
@@ -255,7 +271,9 @@ Partial Public Class Form1
                                     ' The source step of 14 must match the frame width in
                                     ' PicVal503.
                                     .DrawImage(PicVal503.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 2, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 15), New Size(14, 40)), New Rectangle(New Point(14 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                                    .Dispose()
                                 End With
+                                myMatrix.Dispose()
                             End If
                         End If
                         '鎌
@@ -269,7 +287,9 @@ Partial Public Class Form1
                                 ' On this background the strip is 8 wide, so the same acnt reads a
                                 ' different source x than on background 1.
                                 .DrawImage(PicVal501.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) + 1, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         '鎌(2020/08/17)
@@ -283,7 +303,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal504.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) + 1, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                     End If
@@ -324,7 +346,9 @@ Partial Public Class Form1
                                 With Graphics.FromImage(CanvasWork)
                                     .Transform = myMatrix
                                     .DrawImage(PicVal503.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 2, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 15), New Size(14, 40)), New Rectangle(New Point(14 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                                    .Dispose()
                                 End With
+                                myMatrix.Dispose()
                             End If
                         End If
                         '鎌
@@ -336,7 +360,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal501.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) + 1, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         '鎌(2020/08/17)
@@ -350,7 +376,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal504.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) + 1, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 15), New Size(8, 40)), New Rectangle(New Point(8 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                     End If
@@ -393,7 +421,9 @@ Partial Public Class Form1
                                 .Transform = myMatrix
                                 ' The 14x20 box at (x-2, y-5) has its centre at (x+5, y+5).
                                 .DrawImage(PicVal9.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_0_x(i, j) - 2, ch_Teki1_1_V36_En_Val0_0_0_y(i, j) - 5), New Size(14, 20)), New Rectangle(New Point(14 * ch_Teki1_1_V36_En_Val0_0_0_acnt(i, j), 0), New Size(14, 20)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         '鎌
@@ -407,7 +437,9 @@ Partial Public Class Form1
                                 ' This is the same 14x40 cut as the V36 stage-1 sprite, but it is
                                 ' drawn for every enemy i, with no 50-54 limit.
                                 .DrawImage(PicVal503.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_0_x(i, j) - 2, ch_Teki1_1_V36_En_Val0_0_0_y(i, j) - 15), New Size(14, 40)), New Rectangle(New Point(14 * ch_Teki1_1_V36_En_Val0_0_0_acnt(i, j), 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         'miku(2020/08/16)
@@ -421,7 +453,9 @@ Partial Public Class Form1
                                 ' The 30x30 box at (x-10, y-10) is centred on (x+5, y+5). acnt
                                 ' steps the source by 30, so frame 10 reads x 300 to 330.
                                 .DrawImage(PicVal5.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_0_x(i, j) - 10, ch_Teki1_1_V36_En_Val0_0_0_y(i, j) - 10), New Size(30, 30)), New Rectangle(New Point(30 * ch_Teki1_1_V36_En_Val0_0_0_acnt(i, j), 0), New Size(30, 30)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                     End If
@@ -461,7 +495,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal9.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_1_x(i, j) - 2, ch_Teki1_1_V36_En_Val0_0_1_y(i, j) - 5), New Size(14, 20)), New Rectangle(New Point(14 * ch_Teki1_1_V36_En_Val0_0_1_acnt(i, j), 0), New Size(14, 20)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         '鎌
@@ -473,7 +509,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal503.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_1_x(i, j) - 2, ch_Teki1_1_V36_En_Val0_0_1_y(i, j) - 15), New Size(14, 40)), New Rectangle(New Point(14 * ch_Teki1_1_V36_En_Val0_0_1_acnt(i, j), 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                         'miku(2020/08/16)
@@ -485,7 +523,9 @@ Partial Public Class Form1
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = myMatrix
                                 .DrawImage(PicVal5.Image, New Rectangle(New Point(ch_Teki1_1_V36_En_Val0_0_1_x(i, j) - 10, ch_Teki1_1_V36_En_Val0_0_1_y(i, j) - 10), New Size(30, 30)), New Rectangle(New Point(30 * ch_Teki1_1_V36_En_Val0_0_1_acnt(i, j), 0), New Size(30, 30)), GraphicsUnit.Pixel)
+                                .Dispose()
                             End With
+                            myMatrix.Dispose()
                         End If
 
                     End If
