@@ -26,6 +26,7 @@ Partial Public Class Form1
                             ' (x - 20) \ 2. With x = 100 the 20 px sprite spans 90 to 110, centred
                             ' on the slot's point.
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 20 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 20 \ 2), New Size(20, 20)), New Rectangle(New Point(1 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         ' The upper bound comes from the player-shot constant. While it is 79 this
@@ -34,12 +35,14 @@ Partial Public Class Form1
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 40 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 40 \ 2), New Size(40, 40)), New Rectangle(New Point(2 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         If ch_cnt1 >= 80 And ch_cnt1 <= 119 Then
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 60 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 60 \ 2), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         If ch_cnt1 >= 120 And ch_cnt1 <= 159 Then
@@ -48,24 +51,28 @@ Partial Public Class Form1
                             ' The source is cell 5 of the 80 px sheet (x = 400), so PicZbak5b
                             ' needs to be at least 480 px wide.
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 80 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 80 \ 2), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         If ch_cnt1 >= 160 And ch_cnt1 <= 199 Then
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 20 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 20 \ 2), New Size(20, 20)), New Rectangle(New Point(1 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         If ch_cnt1 >= 200 And ch_cnt1 <= 239 Then
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 40 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 40 \ 2), New Size(40, 40)), New Rectangle(New Point(2 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         If ch_cnt1 >= 240 And ch_cnt1 <= 279 Then
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 60 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 60 \ 2), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
                         ' The last band ends at the array MAX, so any slot added by raising MAX
@@ -74,6 +81,7 @@ Partial Public Class Form1
 
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(ch_cnt1) - 80 \ 2, ch_Teki1_1_54_Bakuhatuen1_1_0_y(ch_cnt1) - 80 \ 2), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
 
@@ -105,6 +113,7 @@ Partial Public Class Form1
                             ' By precedence the bullet's rectangle is (x - 5, y - 20), 20 x 50,
                             ' and it draws the 20 x 50 cell at the top-left of PicBbom3.
                             .DrawImage(Me.PicBbom3.Image, New Rectangle(New Point(ch_Teki1_1_54_St1_V4_Val0_0_0_x(yj_i) - 20 \ 2 \ 2, ch_Teki1_1_54_St1_V4_Val0_0_0_y(yj_i) - 80 \ 2 \ 2), New Size(20, 100 \ 2)), New Rectangle(New Point(0 * 20, 0 * 100 \ 2), New Size(20, 100 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -125,6 +134,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = mat
                             .DrawImage(Me.PicBbom3.Image, New Rectangle(New Point(ch_Teki1_1_54_St2_V4_Val0_0_0_x(yj_i) - 20 \ 2 \ 2, ch_Teki1_1_54_St2_V4_Val0_0_0_y(yj_i) - 80 \ 2 \ 2), New Size(20, 100 \ 2)), New Rectangle(New Point(0 * 20, 0 * 100 \ 2), New Size(20, 100 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -145,6 +155,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = mat
                             .DrawImage(Me.PicBbom3.Image, New Rectangle(New Point(ch_Teki1_1_54_St3_V4_Val0_0_0_x(yj_i) - 20 \ 2 \ 2, ch_Teki1_1_54_St3_V4_Val0_0_0_y(yj_i) - 80 \ 2 \ 2), New Size(20, 100 \ 2)), New Rectangle(New Point(0 * 20, 0 * 100 \ 2), New Size(20, 100 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -167,6 +178,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = mat
                             .DrawImage(Me.PicBbom3.Image, New Rectangle(New Point(ch_Teki1_1_54_St3_V4_Val1_0_0_x(yj_i) - 20 \ 2 \ 2, ch_Teki1_1_54_St3_V4_Val1_0_0_y(yj_i) - 80 \ 2 \ 2), New Size(20, 100 \ 2)), New Rectangle(New Point(0 * 20, 0 * 100 \ 2), New Size(20, 100 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -190,6 +202,7 @@ Partial Public Class Form1
                             ' By precedence the rectangle is (x + 1, y - 15), 8 x 40, taken from
                             ' the top-left 8 x 40 cell of PicVal501.
                             .DrawImage(Me.PicVal501.Image, New Rectangle(New Point(ch_Teki1_1_54_St3_V100_En_Val0_0_0_x(yj_i) + 1 \ 1 \ 1, ch_Teki1_1_54_St3_V100_En_Val0_0_0_y(yj_i) - 60 \ 4 \ 1), New Size(8, 80 \ 2)), New Rectangle(New Point(0 * 8, 0 * 80 \ 2), New Size(8, 80 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -212,6 +225,7 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = mat
                             .DrawImage(Me.PicVal501.Image, New Rectangle(New Point(ch_Teki1_1_54_St3_V100_En_Val0_0_1_x(yj_i) + 1 \ 1 \ 1, ch_Teki1_1_54_St3_V100_En_Val0_0_1_y(yj_i) - 60 \ 4 \ 1), New Size(8, 80 \ 2)), New Rectangle(New Point(0 * 8, 0 * 80 \ 2), New Size(8, 80 \ 2)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
                     End If
                 End If
@@ -242,6 +256,7 @@ Partial Public Class Form1
                         ' same amount, so the right and bottom edges stay at x + 32 and y + 32.
                         ' With cn1_1 = 8 the rectangle is (x - 8, y - 8), 40 x 40.
                         .DrawImage(Me.PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_x(ch_cnt1, ino_cnt) - ch_Item1_1_cn1_1(ch_cnt1, ino_cnt) * 1, ch_Item1_1_y(ch_cnt1, ino_cnt) - ch_Item1_1_cn1_1(ch_cnt1, ino_cnt) * 1), New Size(32 + ch_Item1_1_cn1_1(ch_cnt1, ino_cnt), 32 + ch_Item1_1_cn1_1(ch_cnt1, ino_cnt))), New Rectangle(New Point(ch_Item1_1_acnt(ch_cnt1, ino_cnt) * 32, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
             Next
