@@ -64,35 +64,52 @@ Partial Public Class Form1
                     gr.DrawString("Blog  FENNEFEN BLOG", f1, sb1, p11)
                     gr.DrawString("Ci-en  FENNEFEN", f1, sb1, p12)
                     gr.DrawString("(c)2024  FENNEFEN", f1, sb1, p13)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     ' Each banner sits 96 px left of and 29 px above its text line's anchor, at
                     ' the same 100 px spacing. It takes its own jitter, so banner and text do not
                     ' shake together. If the picture box holds no image, DrawImage throws.
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 100 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 200 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 300 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 400 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 500 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 600 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 700 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 800 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 900 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 1000 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 1100 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
                     gr = Graphics.FromImage(CanvasWork)
                     gr.DrawImage(PicStaffRollBana01.Image, ch_StaffRoll1_1_Px + (R1.Next(10) - R1.Next(10)) - 96, ch_StaffRoll1_1_Py + 1200 + (R1.Next(10) - R1.Next(10)) - 29)
+                    gr.Dispose()
+                    f1.Dispose()
+                    f2.Dispose()
+                    sb1.Dispose()
                 End If
                 ' This branch uses the same layout and timing as ship 1, but in OrangeRed and
                 ' without banners.
@@ -127,6 +144,10 @@ Partial Public Class Form1
                     gr.DrawString("Blog  FENNEFEN BLOG", f1, sb1, p11)
                     gr.DrawString("Ci-en  FENNEFEN", f1, sb1, p12)
                     gr.DrawString("(c)2024  FENNEFEN", f1, sb1, p13)
+                    gr.Dispose()
+                    f1.Dispose()
+                    f2.Dispose()
+                    sb1.Dispose()
                 End If
                 ' This branch uses the same layout and timing as ship 1, but in Magenta and
                 ' without banners.
@@ -161,6 +182,10 @@ Partial Public Class Form1
                     gr.DrawString("Blog  FENNEFEN BLOG", f1, sb1, p11)
                     gr.DrawString("Ci-en  FENNEFEN", f1, sb1, p12)
                     gr.DrawString("(c)2024  FENNEFEN", f1, sb1, p13)
+                    gr.Dispose()
+                    f1.Dispose()
+                    f2.Dispose()
+                    sb1.Dispose()
                 End If
             End If
             ' The scroll runs on every frame of the window, even when m_StaffRoll_On is not 1 or
