@@ -18,6 +18,7 @@ Partial Public Class Form1
                 ' 2210, the size is 4k and the corner is pulled back 2k. At 2229, k = 19 gives 76
                 ' px at offset 2, one step short of the 80 px drawn from 2230.
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(CInt((4 * (m_GameTime - 2210))), CInt((4 * (m_GameTime - 2210))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 2230 And m_GameTime <= 2410 Then         '警報演出2
                 Dim g As System.Drawing.Graphics
@@ -33,6 +34,8 @@ Partial Public Class Form1
                 ' this.
                 g.Transform = m
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                m.Dispose()
             End If
             If m_GameTime >= 2411 And m_GameTime <= 2430 Then         '警報演出3
                 Dim g As Graphics
@@ -40,6 +43,7 @@ Partial Public Class Form1
                 ' Phase 3 reverses phase 1. At 2430, k = 19 leaves a 4 px square at offset 38, and
                 ' nothing is drawn after that frame.
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(CInt((80 - (4 * (m_GameTime - 2411)))), CInt((80 - (4 * (m_GameTime - 2411)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             '＝＝＝＝＝
             If m_GameTime >= 2210 And m_GameTime <= 2229 Then         '警報演出１
@@ -49,16 +53,19 @@ Partial Public Class Form1
                 ' edge. Its width grows twice as fast as its height to keep the 2:1 shape, and it
                 ' is never rotated.
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(CInt((8 * (m_GameTime - 2210))), CInt((4 * (m_GameTime - 2210))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 2230 And m_GameTime <= 2410 Then         '警報演出2
                 Dim g As System.Drawing.Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80), CInt((B480 - 80) / 2)), New Size(160, 80)), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 2411 And m_GameTime <= 2430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(CInt((160 - (8 * (m_GameTime - 2411)))), CInt((80 - (4 * (m_GameTime - 2411)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -74,8 +81,9 @@ Partial Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(CInt((4 * (m_GameTime - 3210))), CInt((4 * (m_GameTime - 3210))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
-            If m_GameTime >= 3229 And m_GameTime <= 3410 Then         '警報演出2
+            If m_GameTime >= 3230 And m_GameTime <= 3410 Then         '警報演出2
                 Dim g As System.Drawing.Graphics
                 Dim m As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The angle counts from 3230, at 4 degrees per frame as in the warning.
@@ -83,27 +91,33 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 g.Transform = m
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                m.Dispose()
             End If
             If m_GameTime >= 3411 And m_GameTime <= 3430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(CInt((80 - (4 * (m_GameTime - 3411)))), CInt((80 - (4 * (m_GameTime - 3411)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             '＝＝＝＝＝
             If m_GameTime >= 3210 And m_GameTime <= 3230 Then         '警報演出１
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(CInt((8 * (m_GameTime - 3210))), CInt((4 * (m_GameTime - 3210))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 3230 And m_GameTime <= 3410 Then         '警報演出2
                 Dim g As System.Drawing.Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80), CInt((B480 - 80) / 2)), New Size(160, 80)), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 3411 And m_GameTime <= 3430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(CInt((160 - (8 * (m_GameTime - 3411)))), CInt((80 - (4 * (m_GameTime - 3411)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
 
@@ -122,6 +136,7 @@ Partial Public Class Form1
                 ' With k = m_GameTime - 3961, the size is 2k and the corner is pulled back k, so
                 ' the square reaches 78 px at 4000 about a fixed centre.
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(CInt((2 * (m_GameTime - 3961))), CInt((2 * (m_GameTime - 3961))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If m_GameTime >= 4001 And m_GameTime <= 4100 Then         'NEXTSTAGE1枚目の演出２
                 Dim g As System.Drawing.Graphics
@@ -132,6 +147,8 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 g.Transform = m
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                m.Dispose()
             End If
             If m_GameTime >= 4001 And m_GameTime <= 4100 Then         'NEXTSTAGE2枚目の演出２
                 Dim g As Graphics
@@ -140,12 +157,14 @@ Partial Public Class Form1
                 ' The full 120x18 source is always used, so the strip is squeezed in rather than
                 ' uncovered.
                 g.DrawImage(PicNextStage1_2.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 88), CInt((B480 - 80) / 2 + 31)), New Size(CInt((1.2 * (m_GameTime - 4001))), CInt((18)))), New Rectangle(New Point(0, 0), New Size(120, 18)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             '＝＝＝＝＝
             If m_GameTime >= 3961 And m_GameTime <= 4000 Then         'NEXTSTAGE1枚目の演出１
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(CInt((4 * (m_GameTime - 3961))), CInt((2 * (m_GameTime - 3961))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             ' This right half is drawn after PicNextStage1_2 and covers the strip's whole area.
             ' The strip therefore shows only where this half is transparent, and swapping the
@@ -154,6 +173,7 @@ Partial Public Class Form1
                 Dim g As System.Drawing.Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80), CInt((B480 - 80) / 2)), New Size(160, 80)), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -170,6 +190,7 @@ Partial Public Class Form1
             ' The banner sits 176 px above the centred position used by the other banners. This
             ' keeps it clear of Img2, which starts 120 px above the centre.
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(CInt((2 * (ch_GameOver_Scnt - 41))), CInt((2 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
             Dim g As System.Drawing.Graphics
@@ -180,27 +201,33 @@ Partial Public Class Form1
             g = Graphics.FromImage(CanvasWork)
             g.Transform = m
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2 - 176)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
+            m.Dispose()
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + (1 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(CInt((80 - (2 * (ch_GameOver_Scnt - 141)))), CInt((80 - (2 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         '＝＝＝＝＝
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(CInt((4 * (ch_GameOver_Scnt - 41))), CInt((2 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
             Dim g As System.Drawing.Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80), CInt((B480 - 80) / 2 - 176)), New Size(160, 80)), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (2 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(CInt((160 - (4 * (ch_GameOver_Scnt - 141)))), CInt((80 - (2 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         'NEXTSTAGEに移行
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80 Then
@@ -210,16 +237,19 @@ Partial Public Class Form1
             ' 80 gives 312x234, the full 320x240 is shown from 81 to 140, and it shrinks back the
             ' same way from 141.
             g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + 160 - (4 * (ch_GameOver_Scnt - 41))), CInt((B480 - 240) / 2 + 120 - (3 * (ch_GameOver_Scnt - 41)))), New Size(CInt((8 * (ch_GameOver_Scnt - 41))), CInt((6 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
             Dim g As System.Drawing.Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2), CInt((B480 - 240) / 2)), New Size(320, 240)), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + (4 * (ch_GameOver_Scnt - 141))), CInt((B480 - 240) / 2 + (3 * (ch_GameOver_Scnt - 141)))), New Size(CInt((320 - (8 * (ch_GameOver_Scnt - 141)))), CInt((240 - (6 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
         ' This method never advances ch_GameOver_Scnt; it only restarts it. Once the count passes
         ' 180, the player is made active again and lives are set to 5, replacing any count picked
