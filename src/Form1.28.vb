@@ -541,7 +541,11 @@ Partial Public Class Form1
                 ' Each coordinate is its base plus Next(10) - Next(10), a shake of -9 to +9 px
                 ' around (100, 300).
                 Dim pt_Sgame As New Point(100 + rnd.Next(10) - rnd.Next(10), 300 + rnd.Next(10) - rnd.Next(10))
-                Graphics.FromImage(CanvasWork).DrawString("GAME OVER", font_Sgame, bush_Sgame, pt_Sgame)
+                Using gr_Sgame As Graphics = Graphics.FromImage(CanvasWork)
+                    gr_Sgame.DrawString("GAME OVER", font_Sgame, bush_Sgame, pt_Sgame)
+                End Using
+                font_Sgame.Dispose()
+                bush_Sgame.Dispose()
 
             End If
 
@@ -641,7 +645,7 @@ Partial Public Class Form1
                     ' the 80 x 80 cell at the top-left of the image, whatever Acn holds. From 261
                     ' to 340 the icon grows one pixel a frame about its centre. At 301 it is 40 px
                     ' square, drawn from Px + 20, Py + 20.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + (40) - (0.5) * (m_GameTime - 261)),
+                    DrawImageOnCanvas(CanvasWork, PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + (40) - (0.5) * (m_GameTime - 261)),
                                                                                                            CInt(ch_GameOver1_1_Py + (40) - (0.5) * (m_GameTime - 261))),
                                                                                                  New Size(1 * (m_GameTime - 261),
                                                                                                           1 * (m_GameTime - 261))),
@@ -665,7 +669,8 @@ Partial Public Class Form1
                     ' Each Graphics.FromImage call returns a new Graphics, so this rotation
                     ' applies only to this one draw. The strip drawn afterwards comes from a fresh
                     ' Graphics and is not rotated.
-                    With Graphics.FromImage(CanvasWork)
+                    Using gr_CGOA As Graphics = Graphics.FromImage(CanvasWork)
+                    With gr_CGOA
 
                         .Transform = matrix_Sgame
                         .DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px,
@@ -679,6 +684,7 @@ Partial Public Class Form1
                                                          GraphicsUnit.Pixel)
 
                     End With
+                    End Using
 
                 End If
 
@@ -686,7 +692,7 @@ Partial Public Class Form1
 
                     ' Shrinks one pixel a frame while moving half a pixel right and down, so it
                     ' stays centred. At 960 it is 1 px square.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + (0.5) * (m_GameTime - 881)),
+                    DrawImageOnCanvas(CanvasWork, PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + (0.5) * (m_GameTime - 881)),
                                                                                                            CInt(ch_GameOver1_1_Py + (0.5) * (m_GameTime - 881))),
                                                                                                  New Size(80 - 1 * (m_GameTime - 881),
                                                                                                           80 - 1 * (m_GameTime - 881))),
@@ -701,7 +707,7 @@ Partial Public Class Form1
                 ' The strip shakes by up to 9 px each way every frame, because each offset is the
                 ' difference of two Next(10) values in 0 to 9. From 261 it grows from its top-left
                 ' corner, reaching 158 x 79 px at 340.
-                If m_GameTime >= 261 And m_GameTime <= 340 Then Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px + 80 + rnd.Next(10) - rnd.Next(10),
+                If m_GameTime >= 261 And m_GameTime <= 340 Then DrawImageOnCanvas(CanvasWork, PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px + 80 + rnd.Next(10) - rnd.Next(10),
                                                                                                                                                      ch_GameOver1_1_Py + rnd.Next(10) - rnd.Next(10)),
                                                                                                                              New Size(2 * (m_GameTime - 261),
                                                                                                                                       1 * (m_GameTime - 261))),
@@ -710,7 +716,7 @@ Partial Public Class Form1
                                                                                                                           New Size(160,
                                                                                                                                    80)),
                                                                                                             GraphicsUnit.Pixel)
-                If m_GameTime >= 341 And m_GameTime <= 880 Then Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px + 80 + rnd.Next(10) - rnd.Next(10),
+                If m_GameTime >= 341 And m_GameTime <= 880 Then DrawImageOnCanvas(CanvasWork, PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px + 80 + rnd.Next(10) - rnd.Next(10),
                                                                                                                                                       ch_GameOver1_1_Py + rnd.Next(10) - rnd.Next(10)),
                                                                                                                                             New Size(160,
                                                                                                                                                      80)),
@@ -722,7 +728,7 @@ Partial Public Class Form1
 
                 ' Shrinks from 160 x 80 about its centre down to 2 x 1 px at 960, and the shake
                 ' continues to the end.
-                If m_GameTime >= 881 And m_GameTime <= 960 Then Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + 80 + 2 * (m_GameTime - 881) / 2 + rnd.Next(10) - rnd.Next(10)),
+                If m_GameTime >= 881 And m_GameTime <= 960 Then DrawImageOnCanvas(CanvasWork, PicGameOver1_1.Image, New Rectangle(New Point(CInt(ch_GameOver1_1_Px + 80 + 2 * (m_GameTime - 881) / 2 + rnd.Next(10) - rnd.Next(10)),
                                                                                                                                                      CInt(ch_GameOver1_1_Py + 1 * (m_GameTime - 881) / 2) + rnd.Next(10) - rnd.Next(10)),
                                                                                                                                              New Size(160 - 2 * (m_GameTime - 881),
                                                                                                                                                       80 - 1 * (m_GameTime - 881))),
@@ -746,9 +752,9 @@ Partial Public Class Form1
 
         If m_Back_No = 4 Then
 
-            ' Grows 4 px a frame about the icon centre, to 76 px at 3229. The hold phase also
-            ' starts at 3229, so that frame draws both.
-            If m_GameTime >= 3210 And m_GameTime <= 3229 Then Graphics.FromImage(CanvasWork).DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt((((B270 - 240) / 2) + 40) - (2) * (m_GameTime - 3210)),
+            ' Grows 4 px a frame about the icon centre, to 76 px at 3229. The hold phase starts
+            ' at 3230.
+            If m_GameTime >= 3210 And m_GameTime <= 3229 Then DrawImageOnCanvas(CanvasWork, PicThankYou1_1.Image, New Rectangle(New Point(CInt((((B270 - 240) / 2) + 40) - (2) * (m_GameTime - 3210)),
                                                                                                                                                   CInt((((B480 - 80) / 2) + 40) - (2) * (m_GameTime - 3210))),
                                                                                                                                         New Size(4 * (m_GameTime - 3210),
                                                                                                                                                  4 * (m_GameTime - 3210))),
@@ -757,16 +763,16 @@ Partial Public Class Form1
                                                                                                                         New Size(80,
                                                                                                                                  80)),
                                                                                                           GraphicsUnit.Pixel)
-            If m_GameTime >= 3229 And m_GameTime <= 3410 Then
+            If m_GameTime >= 3230 And m_GameTime <= 3410 Then
 
                 Dim matrix_Sto As New Drawing2D.Matrix()
 
                 ' As above, the PI factors cancel, giving 4 degrees per frame about the centre of
-                ' the 80 px icon. The count starts at 3230, so the frame at 3229 is drawn at -4
-                ' degrees.
+                ' the 80 px icon, counted from 3230.
                 matrix_Sto.RotateAt(CInt((4) * (m_GameTime - 3230) * PI / 180 * 180 / PI), New Point(CInt(((B270 - 240) / 2) + 40), CInt(((B480 - 80) / 2) + 40)))
 
-                With Graphics.FromImage(CanvasWork)
+                Using gr_Sto As Graphics = Graphics.FromImage(CanvasWork)
+                With gr_Sto
 
                     .Transform = matrix_Sto
                     .DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2),
@@ -780,12 +786,13 @@ Partial Public Class Form1
                                                                    GraphicsUnit.Pixel)
 
                 End With
+                End Using
 
             End If
 
             ' Shrinks 4 px a frame while moving 2 px right and down, so it stays centred. At 3430
             ' it is 4 px square.
-            If m_GameTime >= 3411 And m_GameTime <= 3430 Then Graphics.FromImage(CanvasWork).DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + (2) * (m_GameTime - 3411)),
+            If m_GameTime >= 3411 And m_GameTime <= 3430 Then DrawImageOnCanvas(CanvasWork, PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + (2) * (m_GameTime - 3411)),
                                                                                                                                                   CInt(((B480 - 80) / 2) + (2) * (m_GameTime - 3411))),
                                                                                                                                         New Size(80 - 4 * (m_GameTime - 3411),
                                                                                                                                                  80 - 4 * (m_GameTime - 3411))),
@@ -797,7 +804,7 @@ Partial Public Class Form1
 
             ' The strip grows to 160 x 80 at 3230. Its corner moves from the centred origin plus
             ' (160, 40) to plus (80, 0), exactly where the held strip is drawn from 3230.
-            If m_GameTime >= 3210 And m_GameTime <= 3230 Then Graphics.FromImage(CanvasWork).DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt((((B270 - 240) / 2) + 80 + 80) - (4) * (m_GameTime - 3210)),
+            If m_GameTime >= 3210 And m_GameTime <= 3230 Then DrawImageOnCanvas(CanvasWork, PicThankYou1_1.Image, New Rectangle(New Point(CInt((((B270 - 240) / 2) + 80 + 80) - (4) * (m_GameTime - 3210)),
                                                                                                                                                   CInt((((B480 - 80) / 2) + 40) - (2) * (m_GameTime - 3210))),
                                                                                                                                         New Size(8 * (m_GameTime - 3210),
                                                                                                                                                  4 * (m_GameTime - 3210))),
@@ -806,7 +813,7 @@ Partial Public Class Form1
                                                                                                                         New Size(160,
                                                                                                                                  80)),
                                                                                                           GraphicsUnit.Pixel)
-            If m_GameTime >= 3230 And m_GameTime <= 3410 Then Graphics.FromImage(CanvasWork).DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + 80),
+            If m_GameTime >= 3230 And m_GameTime <= 3410 Then DrawImageOnCanvas(CanvasWork, PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + 80),
                                                                                                                                                   CInt(((B480 - 80) / 2))),
                                                                                                                                         New Size(160,
                                                                                                                                                  80)),
@@ -816,7 +823,7 @@ Partial Public Class Form1
                                                                                                                                  80)),
                                                                                                           GraphicsUnit.Pixel)
             ' Shrinks about its centre to 8 x 4 px at 3430.
-            If m_GameTime >= 3411 And m_GameTime <= 3430 Then Graphics.FromImage(CanvasWork).DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + 80 + 4 * (m_GameTime - 3411)),
+            If m_GameTime >= 3411 And m_GameTime <= 3430 Then DrawImageOnCanvas(CanvasWork, PicThankYou1_1.Image, New Rectangle(New Point(CInt(((B270 - 240) / 2) + 80 + 4 * (m_GameTime - 3411)),
                                                                                                                                                   CInt(((B480 - 80) / 2) + 2 * (m_GameTime - 3411))),
                                                                                                                                         New Size(160 - 8 * (m_GameTime - 3411),
                                                                                                                                                  80 - 4 * (m_GameTime - 3411))),
@@ -828,6 +835,12 @@ Partial Public Class Form1
 
         End If
 
+    End Sub
+
+    Private Sub DrawImageOnCanvas(ByVal canvas As Bitmap, ByVal img As Image, ByVal dest As Rectangle, ByVal src As Rectangle, ByVal unit As GraphicsUnit)
+        Using g As Graphics = Graphics.FromImage(canvas)
+            g.DrawImage(img, dest, src, unit)
+        End Using
     End Sub
 
 #End Region
