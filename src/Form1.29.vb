@@ -63,15 +63,16 @@ Partial Public Class Form1
 
                 'ゲージの外円(シアン)の描画
                 Dim penEllipse1 As Pen = New Pen(Color.Cyan, 2)
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ゲージの外円を描画する
-                Graphics.FromImage(CanvasWork).DrawEllipse(penEllipse1, 5, 25, 56, 56)
+                g.DrawEllipse(penEllipse1, 5, 25, 56, 56)
 
                 'メーターの内円を描画する
-                Graphics.FromImage(CanvasWork).DrawEllipse(penEllipse1, 8, 28, 50, 50)
+                g.DrawEllipse(penEllipse1, 8, 28, 50, 50)
 
                 '主要な演算の数学関数はすべてラジアンで動作する為に
                 'メーターの針の角度はラジアンで計算する
-                Graphics.FromImage(CanvasWork).DrawLine(penEllipse1, 33, 53, CSng(33 + 25 * Cos((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)), CSng(53 + 25 * Sin((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)))
+                g.DrawLine(penEllipse1, 33, 53, CSng(33 + 25 * Cos((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)), CSng(53 + 25 * Sin((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)))
 
                 '「JIKI LIFE」の文字列を描く
                 Dim myFont0 As System.Drawing.Font = New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
@@ -81,17 +82,17 @@ Partial Public Class Form1
                 ' size 50.
                 Dim myBrush0 As New SolidBrush(Color.Cyan)
                 Dim myPoint0 As New Point(65, 25)
-                Graphics.FromImage(CanvasWork).DrawString("JIKI LIFE", myFont0, myBrush0, myPoint0)
+                g.DrawString("JIKI LIFE", myFont0, myBrush0, myPoint0)
 
                 'ゲージ(青色)の描画
                 Dim penLine1 As Pen = New Pen(Color.Blue, 8)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine1, 65, 53, 135, 53)
+                g.DrawLine(penLine1, 65, 53, 135, 53)
 
                 'ゲージ(シアン)の描画
                 Dim penLine2 As Pen = New Pen(Color.Cyan, 8)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine2, 65, 53, CSng(135 - 0.7 * ch_Jiki1_1_BonBon_Cnt), 53)
+                g.DrawLine(penLine2, 65, 53, CSng(135 - 0.7 * ch_Jiki1_1_BonBon_Cnt), 53)
 
                 '「GAME TIME」の文字列を描く
                 Dim myFont2 As System.Drawing.Font = New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
@@ -99,17 +100,17 @@ Partial Public Class Form1
                 ' blue track, and at 20 it spans 65 to 121.
                 Dim myBrush2 As New SolidBrush(Color.Cyan)
                 Dim myPoint2 As New Point(145, 40)
-                Graphics.FromImage(CanvasWork).DrawString("GAME TIME", myFont2, myBrush2, myPoint2)
+                g.DrawString("GAME TIME", myFont2, myBrush2, myPoint2)
 
                 'ゲージ(紫色)の描画
                 Dim penLine3 As Pen = New Pen(Color.Violet, 6)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine3, 140, 53, 248, 53)
+                g.DrawLine(penLine3, 140, 53, 248, 53)
 
                 'ゲージ(シアン)の描画
                 Dim penLine4 As Pen = New Pen(Color.Cyan, 2)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine4, 145, 53, CSng(145 + 0.45 * (60 + 0.025 * m_GameTime)), 53)
+                g.DrawLine(penLine4, 145, 53, CSng(145 + 0.45 * (60 + 0.025 * m_GameTime)), 53)
 
                 '「PROCESS」の文字列を描く
                 Dim myFont5 As System.Drawing.Font = New System.Drawing.Font("Geneva", 5, FontStyle.Bold)
@@ -117,23 +118,23 @@ Partial Public Class Form1
                 ' about 174 and at 4100 about 218, both short of the violet track's end at 248.
                 Dim myBrush5 As New SolidBrush(Color.Cyan)
                 Dim myPoint5 As New Point(145, 60)
-                Graphics.FromImage(CanvasWork).DrawString("PROCESS", myFont5, myBrush5, myPoint5)
+                g.DrawString("PROCESS", myFont5, myBrush5, myPoint5)
 
                 '「SHOT」の文字列を描く
                 Dim myFont As System.Drawing.Font = New System.Drawing.Font("Geneva", 5, FontStyle.Bold)
                 Dim myBrush As New SolidBrush(Color.Yellow)
                 Dim myPoint As New Point(10, B480 - 35)
-                Graphics.FromImage(CanvasWork).DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), myFont, myBrush, myPoint)
+                g.DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), myFont, myBrush, myPoint)
 
                 'ゲージ(赤色)の描画
                 Dim penLine5 As Pen = New Pen(Color.Red, 8)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine5, 10, B480 - 20, 80, B480 - 20)
+                g.DrawLine(penLine5, 10, B480 - 20, 80, B480 - 20)
 
                 'ゲージ(黄色)の描画
                 Dim penLine6 As Pen = New Pen(Color.Yellow, 8)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine6, 10, B480 - 20, CSng(10 + 2.7 * ch_Jiki1_1_Shot1_1_Py_St), B480 - 20)
+                g.DrawLine(penLine6, 10, B480 - 20, CSng(10 + 2.7 * ch_Jiki1_1_Shot1_1_Py_St), B480 - 20)
 
                 '「BladeCircle」の文字列を描く
                 Dim myFont1 As System.Drawing.Font = New System.Drawing.Font("Geneva", 5, FontStyle.Bold)
@@ -141,12 +142,12 @@ Partial Public Class Form1
                 ' track's end at 80, and larger values draw past it.
                 Dim myBrush1 As New SolidBrush(Color.Yellow)
                 Dim myPoint1 As New Point(90, B480 - 35)
-                Graphics.FromImage(CanvasWork).DrawString("BladeCircle : " & Str(ch_Jiki1_1_BonBon_Cnt), myFont1, myBrush1, myPoint1)
+                g.DrawString("BladeCircle : " & Str(ch_Jiki1_1_BonBon_Cnt), myFont1, myBrush1, myPoint1)
 
                 'ゲージ(マゼンタ)の描画
                 Dim penLine7 As Pen = New Pen(Color.Magenta, 8)
                 'ゲージを描画する
-                Graphics.FromImage(CanvasWork).DrawLine(penLine7, 90, B480 - 20, 90 + 60, B480 - 20)
+                g.DrawLine(penLine7, 90, B480 - 20, 90 + 60, B480 - 20)
 
                 'ゲージ(黄色)の描画
                 Dim penLine8 As Pen = New Pen(Color.Yellow, 8)
@@ -154,13 +155,13 @@ Partial Public Class Form1
                 If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 10 Then
                     ' Counts 0 to 10 grow the bar 3 px each, from 90 to 120. Counts outside 0 to
                     ' 20 draw no yellow bar.
-                    Graphics.FromImage(CanvasWork).DrawLine(penLine8, 90, B480 - 20, 90 + 3 * (ch_Jiki1_1_BonBon_Cnt), B480 - 20)
+                    g.DrawLine(penLine8, 90, B480 - 20, 90 + 3 * (ch_Jiki1_1_BonBon_Cnt), B480 - 20)
                 End If
 
                 'ゲージを描画する
                 If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 20 Then
                     ' Counts 11 to 20 draw back from the track end, 150 at 11 down to 123 at 20.
-                    Graphics.FromImage(CanvasWork).DrawLine(penLine8, 90, B480 - 20, 150 - 3 * (ch_Jiki1_1_BonBon_Cnt - 11), B480 - 20)
+                    g.DrawLine(penLine8, 90, B480 - 20, 150 - 3 * (ch_Jiki1_1_BonBon_Cnt - 11), B480 - 20)
                 End If
 
                 '「BAKUHATU」の文字列とゲージを描く
@@ -168,7 +169,7 @@ Partial Public Class Form1
                 Dim myBrush04 As New SolidBrush(Color.Yellow)
                 Dim myPoint04 As New Point(500, B480 - 35)
                 Dim penLine04 As Pen = New Pen(Color.Red, 12)
-                Graphics.FromImage(CanvasWork).DrawLine(penLine04, 495, B480 - 20, 595, B480 - 20)
+                g.DrawLine(penLine04, 495, B480 - 20, 595, B480 - 20)
 
                 'ゲージ(マゼンタ)の描画
                 Dim penLine04b As Pen = New Pen(Color.Magenta, 8)
@@ -177,18 +178,23 @@ Partial Public Class Form1
                 ' bar of any enemy shows. ch_Teki1_1_BonBon_Cnt needs MAX + 1 entries.
                 For k01_2 = 0 To ch_Teki1_1_MAX
                     '爆発の文字列を書く
-                    Graphics.FromImage(CanvasWork).DrawString("BAKUHATU", myFont04, myBrush04, myPoint04)
+                    g.DrawString("BAKUHATU", myFont04, myBrush04, myPoint04)
                     'ゲージを描画する
                     If ch_Teki1_1_BonBon_Cnt(k01_2) >= 0 And ch_Teki1_1_BonBon_Cnt(k01_2) <= 10 Then
                         ' Counts 0 to 10 run 9 px each, from 500 to 590.
-                        Graphics.FromImage(CanvasWork).DrawLine(penLine04b, 500, B480 - 20, 500 + 9 * ch_Teki1_1_BonBon_Cnt(k01_2), B480 - 20)
+                        g.DrawLine(penLine04b, 500, B480 - 20, 500 + 9 * ch_Teki1_1_BonBon_Cnt(k01_2), B480 - 20)
                     End If
                     'ゲージを描画する
                     If ch_Teki1_1_BonBon_Cnt(k01_2) >= 11 And ch_Teki1_1_BonBon_Cnt(k01_2) <= 20 Then
                         ' Counts 11 to 20 run back from 590 to 509.
-                        Graphics.FromImage(CanvasWork).DrawLine(penLine04b, 500, B480 - 20, 590 - 9 * (ch_Teki1_1_BonBon_Cnt(k01_2) - 11), B480 - 20)
+                        g.DrawLine(penLine04b, 500, B480 - 20, 590 - 9 * (ch_Teki1_1_BonBon_Cnt(k01_2) - 11), B480 - 20)
                     End If
                 Next k01_2
+                g.Dispose()
+                penEllipse1.Dispose() : penLine1.Dispose() : penLine2.Dispose() : penLine3.Dispose() : penLine4.Dispose() : penLine5.Dispose()
+                penLine6.Dispose() : penLine7.Dispose() : penLine8.Dispose() : penLine04.Dispose() : penLine04b.Dispose()
+                myFont0.Dispose() : myFont2.Dispose() : myFont5.Dispose() : myFont.Dispose() : myFont1.Dispose() : myFont04.Dispose()
+                myBrush0.Dispose() : myBrush2.Dispose() : myBrush5.Dispose() : myBrush.Dispose() : myBrush1.Dispose() : myBrush04.Dispose()
             End If
         End If
     End Sub
@@ -206,10 +212,12 @@ Partial Public Class Form1
                 ' for 3. Any other m_Jiki_No shows no score.
                 Dim myBrush As New SolidBrush(Color.Yellow)
                 Dim myPoint As New Point(2, 2)
-                Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
                 Dim myBrush1 As New SolidBrush(Color.Yellow)
                 Dim myPoint1 As New Point(135, 2)
-                Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.Dispose() : myFont.Dispose() : myBrush.Dispose() : myBrush1.Dispose()
             End If
             'ワンランクパワーアップ自機
             If m_Jiki_No = 2 Then
@@ -217,10 +225,12 @@ Partial Public Class Form1
                 Dim myFont As System.Drawing.Font = New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                 Dim myBrush As New SolidBrush(Color.OrangeRed)
                 Dim myPoint As New Point(2, 2)
-                Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
                 Dim myBrush1 As New SolidBrush(Color.OrangeRed)
                 Dim myPoint1 As New Point(135, 2)
-                Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.Dispose() : myFont.Dispose() : myBrush.Dispose() : myBrush1.Dispose()
             End If
             'ダブルサイズ自機
             If m_Jiki_No = 3 Then
@@ -228,22 +238,25 @@ Partial Public Class Form1
                 Dim myFont As System.Drawing.Font = New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                 Dim myBrush As New SolidBrush(Color.Magenta)
                 Dim myPoint As New Point(2, 2)
-                Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, myPoint)
                 Dim myBrush1 As New SolidBrush(Color.Magenta)
                 Dim myPoint1 As New Point(135, 2)
-                Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush1, myPoint1)
+                g.Dispose() : myFont.Dispose() : myBrush.Dispose() : myBrush1.Dispose()
             End If
         End If
     End Sub
     'タイトル描写
     Sub Draw_Title1_1_1(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         'Back1
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
 
             If m_GameTime >= 0 And m_GameTime <= 200 Then
                 'フィールド[CanvasWork]を黒で塗りつぶす
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                g.FillRectangle(Brushes.Black, 0, 0, B270, B480)
 
                 If m_Back_No >= 0 Then
                     ' For ticks 0 to 36 the image grows about the canvas centre by 10 × 13.3 px
@@ -256,16 +269,17 @@ Partial Public Class Form1
                         ' spin direction alternates. B270 / 2 is a Double that Option Strict Off
                         ' converts to the Integer Point coordinates.
                         myMatrix.RotateAt(-10 * (m_GameTime - 0), New Point(B270 / 2, B480 / 2))
-                        With Graphics.FromImage(CanvasWork)
+                        With g
                             ' The transform applies only to drawing done through this Graphics
                             ' after it is set, so the draw must stay inside this With.
                             .Transform = myMatrix
+                            myMatrix.Dispose()
                             '回転後の描画
                             .DrawImage(PicTitle01.Image, CSng(B270 / 2 - 5 * (m_GameTime - 0)), CSng(B480 / 2 - 6.65 * (m_GameTime - 0)), CSng(10 * (m_GameTime - 0)), CSng(13.3 * (m_GameTime - 0)))
                         End With
                     End If
                     If m_GameTime >= 37 And m_GameTime <= 200 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicTitle01.Image, 0, 0, B270, B480)
+                        g.DrawImage(PicTitle01.Image, 0, 0, B270, B480)
                     End If
                 End If
             End If
@@ -275,25 +289,27 @@ Partial Public Class Form1
 
             If m_GameTime >= 0 And m_GameTime <= 200 Then
                 'フィールド[CanvasWork]を黒で塗りつぶす
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                g.FillRectangle(Brushes.Black, 0, 0, B270, B480)
 
                 If m_Back_No >= 0 Then
                     If m_GameTime >= 0 And m_GameTime <= 36 Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
                         ' This is the same animation as above, with the opposite spin.
                         myMatrix.RotateAt(10 * (m_GameTime - 0), New Point(B270 / 2, B480 / 2))
-                        With Graphics.FromImage(CanvasWork)
+                        With g
                             .Transform = myMatrix
+                            myMatrix.Dispose()
                             '回転後の描画
                             .DrawImage(PicTitle01.Image, CSng(B270 / 2 - 5 * (m_GameTime - 0)), CSng(B480 / 2 - 6.65 * (m_GameTime - 0)), CSng(10 * (m_GameTime - 0)), CSng(13.3 * (m_GameTime - 0)))
                         End With
                     End If
                     If m_GameTime >= 37 And m_GameTime <= 200 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicTitle01.Image, 0, 0, B270, B480)
+                        g.DrawImage(PicTitle01.Image, 0, 0, B270, B480)
                     End If
                 End If
             End If
         End If
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Runs once per tick. All moves and firing happen after the frame is handed to PicOnScreen1,
@@ -397,7 +413,9 @@ Partial Public Class Form1
         'タイトル描画
         Draw_Title1_1_1(ChCanvas)
         'フォームにCanvasWork(レイヤー)のビットマップをセット
+        Dim oldImage As Image = PicOnScreen1.Image
         PicOnScreen1.Image = ChCanvas
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         '背景移動
         MoveBack0_0_0()
