@@ -200,8 +200,8 @@ Partial Public Class Form1
         If ch_Jiki1_1_Shot1_1_Py_Ft = 1 Then
             If ch_Jiki1_1_Shot1_1_No = 1 Or ch_Jiki1_1_Shot1_1_No = 2 Then
                 ch_Jiki1_1_Shot1_1_Py_St += 1
-                ' Py_St is incremented before this test, so this first group fires only when the
-                ' counter enters the call at -1. After the reset to 0 below, the next call sees 1.
+                ' Py_St is incremented before this test, so this first group fires when the
+                ' counter enters the call at -1, which the reset below leaves it at.
                 If ch_Jiki1_1_Shot1_1_Py_St = 0 Then
                     PutJiki1_1Shot1_1(0)
                     PutJiki1_1Shot1_1(10)
@@ -252,9 +252,9 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1(19)
                     PutJiki1_1Shot1_1(29)
                 End If
-                ' One cycle is 27 calls. A group fires every third call (3, 6, ... 27), so each
+                ' One cycle is 28 calls. A group fires every third call (0, 3, ... 27), so each
                 ' slot is refilled at most once a cycle.
-                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = 0
+                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = -1
             End If
             If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 4 Then
                 ch_Jiki1_1_Shot1_1_Py_St += 1
@@ -328,7 +328,7 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1(39)
                     PutJiki1_1Shot1_1(49)
                 End If
-                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = 0
+                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = -1
             End If
 
             If ch_Jiki1_1_Shot1_1_No = 5 Then
@@ -424,7 +424,7 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1(59)
                     PutJiki1_1Shot1_1(ch_Jiki1_1_Shot1_1_MAX)
                 End If
-                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = 0
+                If ch_Jiki1_1_Shot1_1_Py_St >= 27 Then ch_Jiki1_1_Shot1_1_Py_St = -1
             End If
 
 

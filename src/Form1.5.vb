@@ -298,9 +298,8 @@ Partial Public Class Form1
 
     Public Sub SetJiki1_1Shot1_7()
         If ch_Jiki1_1_Shot1_7_Py_Ft = 1 Then
-            ' The counter is raised before the checks, so the waves at 3, 6, ..., 27 repeat every
-            ' 27 calls. Shots 0–7 fire only when the count enters at -1, because the reset leaves
-            ' it at 0 and the next call makes it 1.
+            ' The counter is raised before the checks, so the waves at 0, 3, ..., 27 repeat every
+            ' 28 calls. Shots 0–7 fire when the count enters at -1, which the reset leaves it at.
             ch_Jiki1_1_Shot1_7_Py_St += 1
             If ch_Jiki1_1_Shot1_7_Py_St = 0 Then
                 PutJiki1_1Shot1_7(0)
@@ -403,7 +402,7 @@ Partial Public Class Form1
                 PutJiki1_1Shot1_7(79)
             End If
             ' The reset happens in the same call as the 27 wave.
-            If ch_Jiki1_1_Shot1_7_Py_St >= 27 Then ch_Jiki1_1_Shot1_7_Py_St = 0
+            If ch_Jiki1_1_Shot1_7_Py_St >= 27 Then ch_Jiki1_1_Shot1_7_Py_St = -1
         End If
     End Sub
 End Class
