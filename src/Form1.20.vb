@@ -11,6 +11,7 @@ Partial Public Class Form1
     ''' (Px+15, Py+25).
     ''' </summary>
     Public Sub Draw_Teki1_1_1(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim iL As Integer
         ' Slots 0–125 are scanned, so every ch_Teki1_1_* array must hold at least 126 elements.
         ' Slots with no branch below (34–39, 44–49, 53 and 55–125) draw nothing while alive, but
@@ -38,8 +39,8 @@ Partial Public Class Form1
                                     ' each step of BkfCnt1_1. VB's / is not integer division, so
                                     ' odd Sx or Sy values leave a half pixel that is rounded when
                                     ' passed to Point and Size.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
                                     ' With D2_1D = 1 the body is drawn as the two 30×60 halves of
                                     ' the image. The left half grows leftward by Sx1_1 and the
                                     ' right half rightward by Sx1_2, so the seam stays at Px+15.
@@ -47,21 +48,21 @@ Partial Public Class Form1
                                     ' centre stays at Py+15. Example: Sx1_1 = 6, Sy1_1 = 10 gives
                                     ' a 36×70 rectangle from (Px-21, Py-20) whose right edge is
                                     ' still Px+15.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 + 30, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 + 30, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
                                 Else
                                     ' The plain exhaust is two 10-px-wide flames at x = Px-1 and x
                                     ' = Px+21, symmetric about Px+15. The source here is 12×8,
                                     ' while the split branch reads 16×8 of PicMyshot1yg, so the
                                     ' two paths do not sample the same region. Example: BkfCnt1_1
                                     ' = 3 gives a 31-px flame from Py-35 down to Py-4.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                     ' This overload scales the whole image into a 60×60 box. The
                                     ' split branch instead cuts fixed 30×60 pixel halves. The two
                                     ' paths show the same picture only if PicTeki1_0_1's image is
                                     ' exactly 60×60 pixels.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 15, ch_Teki1_1_Py(iL) - 15, 60, 60)
+                                    g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 15, ch_Teki1_1_Py(iL) - 15, 60, 60)
                                 End If
                             End If
                         End If
@@ -100,24 +101,24 @@ Partial Public Class Form1
                                     ' For the 80-px body the flame sits 10 px lower than for the
                                     ' 60-px body: it starts from Py+5, and in the plain path its
                                     ' bottom edge is at Py+6.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
                                     ' The full 80×80 base body is drawn first, and the two 40×80
                                     ' PicTeki1_0_3 halves are painted over it. The left half sits
                                     ' at x = Px-25-Rt1_2 and the right half at x = Px+15+Rt1_2. At
                                     ' the peak Rt1_2 = 18 they sit 36 px further apart than at
                                     ' rest, and the base shows in the gap.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL) - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
+                                    g.DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL) - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
                                     ' In the plain path the two halves keep a fixed 40×80 size and
                                     ' only move apart by Rt1_2.
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25), New Size(40, 80)), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25), New Size(40, 80)), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25), New Size(40, 80)), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicTeki1_0_3.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25), New Size(40, 80)), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
                                 End If
                             End If
                         End If
@@ -127,14 +128,14 @@ Partial Public Class Form1
                     ' wobble.
                     If iL = 3 Or iL = 4 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 + 30, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 15 + 30, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(30 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 15, ch_Teki1_1_Py(iL) - 15, 60, 60)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 15, ch_Teki1_1_Py(iL) - 15, 60, 60)
                         End If
                     End If
 
@@ -144,16 +145,16 @@ Partial Public Class Form1
                     If (iL >= 5 And iL <= 14) Or (iL >= 15 And iL <= 17) Or (iL >= 19 And iL <= 21) Or iL = 42 Or iL = 43 Then
                         If m_Back_No >= 1 And m_Back_No <= 2 Then
                             If D2_1D = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 25 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
                             Else
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                 ' Plain path at stages 1–2: PicTeki1_0_4 is scaled whole to 80×80
                                 ' and centred on (Px+15, Py+15).
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
+                                g.DrawImage(PicTeki1_0_4.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 25, 80, 80)
                             End If
                         End If
 
@@ -187,23 +188,23 @@ Partial Public Class Form1
                             End If
 
                             If D2_1D = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) + 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
                                 ' At stages 3–8 these slots get a 100×100 PicTeki1_0_1 base,
                                 ' centred on (Px+15, Py+15), under the 80-px PicTeki1_0_4 halves.
                                 ' The halves move down by Rt1_3 as well as apart by Rt1_2, so a
                                 ' positive Rt1_3 shifts both halves lower on screen.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 35, ch_Teki1_1_Py(iL) - 35, 100, 100)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL) - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL) - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL) - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 35, ch_Teki1_1_Py(iL) - 35, 100, 100)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL) - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL) - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 80 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL) - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 80 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
                             Else
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 35, ch_Teki1_1_Py(iL) - 35, 100, 100)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) + 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_1.Image, ch_Teki1_1_Px(iL) - 35, ch_Teki1_1_Py(iL) - 35, 100, 100)
                                 ' In the plain path the halves keep 40×80 and follow both offsets:
                                 ' x by Rt1_2 and y by Rt1_3.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL)), New Size(40, 80)), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL)), New Size(40, 80)), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL)), New Size(40, 80)), New Rectangle(New Point(0, 0), New Size(40, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40 + ch_Teki1_1_Rt1_2(iL), ch_Teki1_1_Py(iL) - 25 + ch_Teki1_1_Rt1_3(iL)), New Size(40, 80)), New Rectangle(New Point(40, 0), New Size(40, 80)), GraphicsUnit.Pixel)
                             End If
                         End If
                     End If
@@ -213,14 +214,14 @@ Partial Public Class Form1
                     ' 52.
                     If iL = 18 Or iL = 22 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
@@ -228,14 +229,14 @@ Partial Public Class Form1
                     ' its centre sits 10 px lower than every other sprite's.
                     If iL = 23 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_54.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 105 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 85 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(120 + ch_Teki1_1_Sx1_1(iL), 220 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(120, 220)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_54.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 105 + 120, ch_Teki1_1_Py(iL) - 85 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(120 + ch_Teki1_1_Sx1_2(iL), 220 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(120, 0), New Size(120, 220)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_54.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 105 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 85 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(120 + ch_Teki1_1_Sx1_1(iL), 220 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(120, 220)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_54.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 105 + 120, ch_Teki1_1_Py(iL) - 85 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(120 + ch_Teki1_1_Sx1_2(iL), 220 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(120, 0), New Size(120, 220)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_54.Image, ch_Teki1_1_Px(iL) - 105, ch_Teki1_1_Py(iL) - 85, 240, 220)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_54.Image, ch_Teki1_1_Px(iL) - 105, ch_Teki1_1_Py(iL) - 85, 240, 220)
                         End If
                     End If
 
@@ -243,27 +244,27 @@ Partial Public Class Form1
                     ' halves in the split path.
                     If iL = 24 Or iL = 25 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_52.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_52.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_52.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_52.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_52.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_52.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
                     If iL = 26 Or iL = 27 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
@@ -273,27 +274,27 @@ Partial Public Class Form1
                     If iL = 28 Or iL = 29 Or iL = 30 Then
                         If m_Back_No >= 1 And m_Back_No <= 4 Then
                             If D2_1D = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                             Else
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                             End If
                         End If
 
                         If m_Back_No = 5 Then
                             If D2_1D = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                             Else
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                             End If
                         End If
                     End If
@@ -302,27 +303,27 @@ Partial Public Class Form1
                     ' (Px+15, Py+15), whatever the stage.
                     If iL = 31 Or iL = 32 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
                         End If
                     End If
 
                     If iL = 33 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
@@ -348,7 +349,7 @@ Partial Public Class Form1
 
                                     ' Graphics.FromImage returns a new Graphics on every call. The
                                     ' Transform set here lives only on this object. Every other
-                                    ' DrawImage in the loop gets a fresh, unrotated Graphics, so
+                                    ' DrawImage in the loop goes through the unrotated g, so
                                     ' the rotation never carries over to later slots and there is
                                     ' nothing to restore afterwards.
                                     With Graphics.FromImage(CanvasWork)
@@ -363,18 +364,20 @@ Partial Public Class Form1
                                             .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                             .DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
                                         End If
+                                        .Dispose()
                                     End With
+                                    myMatrix.Dispose()
 
                                 Else
                                     If D2_1D = 1 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
                                     Else
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
                                     End If
                                 End If
                             End If
@@ -398,17 +401,19 @@ Partial Public Class Form1
                                             .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                             .DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
                                         End If
+                                        .Dispose()
                                     End With
+                                    myMatrix.Dispose()
                                 Else
                                     If D2_1D = 1 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 60)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 60)), GraphicsUnit.Pixel)
                                     Else
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
                                     End If
                                 End If
                             End If
@@ -429,17 +434,19 @@ Partial Public Class Form1
                                             .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                             .DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
                                         End If
+                                        .Dispose()
                                     End With
+                                    myMatrix.Dispose()
                                 Else
                                     If D2_1D = 1 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 100 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 100)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 35 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 100 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 100)), GraphicsUnit.Pixel)
                                     Else
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_8.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 35, 80, 100)
                                     End If
                                 End If
                             End If
@@ -460,17 +467,19 @@ Partial Public Class Form1
                                             .DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                             .DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
                                         End If
+                                        .Dispose()
                                     End With
+                                    myMatrix.Dispose()
                                 Else
                                     If D2_1D = 1 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 60)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_1(iL), 60 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(40, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 25 + 40, ch_Teki1_1_Py(iL) - 15 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(40 + ch_Teki1_1_Sx1_2(iL), 60 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(40, 0), New Size(40, 60)), GraphicsUnit.Pixel)
                                     Else
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                        g.DrawImage(PicTeki1_0_9.Image, ch_Teki1_1_Px(iL) - 25, ch_Teki1_1_Py(iL) - 15, 80, 60)
                                     End If
                                 End If
                             End If
@@ -481,27 +490,27 @@ Partial Public Class Form1
                     ' at every stage.
                     If iL = 50 Or iL = 51 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_51.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_51.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
                     If iL = 52 Then
                         If D2_1D = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 - 10 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_1(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_1(iL) / 2, 1 + ch_Teki1_1_Sy1_1(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 11 + 10, ch_Teki1_1_Py(iL) - 5 - ch_Teki1_1_Sy1_2(iL) / 2 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(8 + ch_Teki1_1_Sx1_2(iL) / 2, 1 + ch_Teki1_1_Sy1_2(iL) + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(16, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 - ch_Teki1_1_Sx1_1(iL), ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_1(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_1(iL), 160 + ch_Teki1_1_Sy1_1(iL))), New Rectangle(New Point(0, 0), New Size(100, 160)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) - 85 + 100, ch_Teki1_1_Py(iL) - 65 - ch_Teki1_1_Sy1_2(iL) / 2), New Size(100 + ch_Teki1_1_Sx1_2(iL), 160 + ch_Teki1_1_Sy1_2(iL))), New Rectangle(New Point(100, 0), New Size(100, 160)), GraphicsUnit.Pixel)
                         Else
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 - 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicMyshot1yg.Image, New Rectangle(New Point(ch_Teki1_1_Px(iL) + 10 + 11, ch_Teki1_1_Py(iL) - 5 - 10 * ch_Teki1_1_BkfCnt1_1(iL)), New Size(10, 1 + 10 * ch_Teki1_1_BkfCnt1_1(iL))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_53.Image, ch_Teki1_1_Px(iL) - 85, ch_Teki1_1_Py(iL) - 65, 200, 160)
                         End If
                     End If
 
@@ -511,13 +520,13 @@ Partial Public Class Form1
                     ' (Px+15, Py+15). At any other stage nothing is drawn while the slot is alive.
                     If iL = 54 Then
                         If m_Back_No = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTekiB1_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 165, 440, 360)
+                            g.DrawImage(PicTekiB1_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 165, 440, 360)
                         End If
                         If m_Back_No = 2 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTekiB2_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 175, 440, 380)
+                            g.DrawImage(PicTekiB2_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 175, 440, 380)
                         End If
                         If m_Back_No = 3 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicTekiB3_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 175, 440, 380)
+                            g.DrawImage(PicTekiB3_0_1.Image, ch_Teki1_1_Px(iL) - 205, ch_Teki1_1_Py(iL) - 175, 440, 380)
                         End If
                     End If
 
@@ -558,6 +567,7 @@ Partial Public Class Form1
 
             End If
         Next iL
+        g.Dispose()
     End Sub
 
 End Class
