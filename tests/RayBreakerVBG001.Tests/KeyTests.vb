@@ -44,14 +44,25 @@ Public Class KeyTests
             Dim py = ElementOf(f, "ch_Jiki1_1_Shot1_1_Py", slot)
             Tick(f)
             Assert.True(ElementOf(f, "ch_Jiki1_1_Shot1_1_Py", slot) < py)
+            Assert.True(SlotFiresWithin(f, "ch_Jiki1_1_Shot1_1_Active", 60), "the first group of the cycle")
             Key(f, Keys.Space, False)
             Key(f, Keys.B, True)
             Tick(f, 5)
             Assert.True(AnyActive(f, "ch_Jiki1_1_Shot1_7_Active"))
+            Assert.True(SlotFiresWithin(f, "ch_Jiki1_1_Shot1_7_Active", 60), "the first wave of the cycle")
             Key(f, Keys.B, False)
             Assert.Equal(0, IntOf(f, "ch_Jiki1_1_Shot1_7_Py_Ft"))
         End Using
     End Sub
+
+    ''' <summary>Whether slot 0, which only the first group of a firing cycle fills, flies within the ticks.</summary>
+    Private Function SlotFiresWithin(ByVal f As Form, ByVal activeName As String, ByVal ticks As Integer) As Boolean
+        For i As Integer = 1 To ticks
+            Tick(f)
+            If ElementOf(f, activeName, 0) = 1 Then Return True
+        Next
+        Return False
+    End Function
 
     <Fact>
     Public Sub SwitchKeysSetTheirFlagsAndEscCloses()

@@ -8,6 +8,11 @@ Public Class StartTests
             Assert.Equal(0, CInt(GetValue(f, "m_Back_No")))
             Tick(f)
             Assert.Equal(1, CInt(GetValue(f, "m_Back_No")))
+            Dim screen = CType(GetValue(f, "PicOnScreen1"), PictureBox)
+            Dim frame = screen.Image
+            Tick(f)
+            Assert.NotSame(frame, screen.Image)
+            Assert.Throws(Of ArgumentException)(Function() frame.Width)
         End Using
     End Sub
 End Class
