@@ -271,13 +271,13 @@ Partial Public Class Form1
                 ' fire from 30 px left. The _0_1 routines use the same offsets to the right.
                 If (Kazu0 = 54) Then
 
-                    ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 - 120))
-                    ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
+                    ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 10 - 120)
+                    ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 10)
 
 
                 ElseIf (Kazu0 >= 28 And Kazu0 <= 55) Then
-                    ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 - 30))
-                    ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
+                    ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 10 - 30)
+                    ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 10)
                 End If
 
             End If
@@ -415,13 +415,13 @@ Partial Public Class Form1
 
                 If (Kazu0 = 54) Then
 
-                    ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 + 120))
-                    ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
+                    ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 10 + 120)
+                    ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 10)
 
 
                 ElseIf (Kazu0 >= 28 And Kazu0 <= 55) Then
-                    ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Px(Kazu0) + 10 + 30))
-                    ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (CInt(ch_Teki1_1_Py(Kazu0) + 10))
+                    ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 10 + 30)
+                    ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 10)
                 End If
 
             End If

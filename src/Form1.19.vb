@@ -27,37 +27,37 @@ Partial Public Class Form1
                         ' Part heights scale with BkfCn1_1 while widths stay fixed, so at 0 the
                         ' parts have no height and do not show. Offsets are written as the body
                         ' origin plus the part's position inside the body image.
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 209 - 58), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 - 1, 22, 6 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 209 - 58, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 - 1, 22, 6 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 209 + 58), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 - 1, 22, 6 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 209 + 58, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 - 1, 22, 6 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         Dim myMatrix6 As New Drawing2D.Matrix
                         ' These two parts use their own fixed 10 and -10 degree tilts instead of
                         ' the body's rotation, so they do not turn with Dr1_1.
-                        myMatrix6.RotateAt(10, New Drawing.Point(CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 113 + 15), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14))
+                        myMatrix6.RotateAt(10, New Drawing.Point(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 113 + 15, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14))
 
                         Dim g6 As Graphics = Graphics.FromImage(CanvasWork)
                         g6.Transform = myMatrix6
 
-                        g6.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 113), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g6.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 113, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
                         g6.Dispose()
 
                         Dim myMatrix7 As New Drawing2D.Matrix
-                        myMatrix7.RotateAt(-10, New Drawing.Point(CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113 + 15), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14))
+                        myMatrix7.RotateAt(-10, New Drawing.Point(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113 + 15, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14))
 
                         Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                         g7.Transform = myMatrix7
 
-                        g7.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g7.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 113, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 14, 30, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
                         g7.Dispose()
 
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 13), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 116, 30, 16 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 13, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 116, 30, 16 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 13), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 116, 30, 16 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 13, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 116, 30, 16 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 100), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 34, 30, 33 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 100, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 34, 30, 33 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 100), ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 34, 30, 33 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB1_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 100, ch_Teki1_1_Toujyou_Py(i) - 165 + 180 + 34, 30, 33 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         ' The body is drawn last so it covers the inner ends of the parts. Drawing
                         ' it earlier would put the parts on top of it.
@@ -73,17 +73,17 @@ Partial Public Class Form1
                         Dim g5 As Graphics = Graphics.FromImage(CanvasWork)
                         g5.Transform = myMatrix5
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 214), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 87, 12, 12 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 214, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 87, 12, 12 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 214), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 87, 12, 12 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 214, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 87, 12, 12 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 44), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 119, 30, 14 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 - 44, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 119, 30, 14 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 44), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 119, 30, 14 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 205 + 44, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 119, 30, 14 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_3.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 195 - 89), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 155, 50, 28 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_3.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 195 - 89, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 155, 50, 28 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_3.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 195 + 89), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 155, 50, 28 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB2_0_1_Tj1_1_Bkf1_3.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 195 + 89, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 155, 50, 28 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         ' This body is 20 pixels taller and starts 10 pixels higher than the first
                         ' boss's body.
@@ -99,28 +99,28 @@ Partial Public Class Form1
                         Dim g5 As Graphics = Graphics.FromImage(CanvasWork)
                         g5.Transform = myMatrix5
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 202 - 14), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 96, 36, 27 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 202 - 14, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 96, 36, 27 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_1.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 202 + 14), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 96, 36, 27 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 202 + 14, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 96, 36, 27 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 207 - 68), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 138, 26, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 207 - 68, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 138, 26, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_2.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 207 + 68), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 138, 26, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_2.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 207 + 68, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 138, 26, 17 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_3.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 197 - 124), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 160, 46, 34 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_3.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 197 - 124, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 160, 46, 34 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_3.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 197 + 124), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 160, 46, 34 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_3.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 197 + 124, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 160, 46, 34 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         ' On each side the three parts step 22 and then 18 pixels inward and 8
                         ' pixels up each, forming a staircase.
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201 + 22 + 18), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201 + 22), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201 + 22 + 18, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201 + 22, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 - 201, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201 - 22 - 18), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201 - 22), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
-                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, CInt(ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201), ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201 - 22 - 18, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201 - 22, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104 - 8, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
+                        g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1_Bkf1_4.Image, ch_Teki1_1_Toujyou_Px(i) - 205 + 211 + 201, ch_Teki1_1_Toujyou_Py(i) - 175 + 190 + 104, 18, 18 * ch_Teki1_1_Toujyou_BkfCn1_1(i))
 
                         g5.DrawImage(Me.PicTekiB3_0_1_Tj1_1.Image, ch_Teki1_1_Toujyou_Px(i) - 205, ch_Teki1_1_Toujyou_Py(i) - 175, 440, 380)
                         g5.Dispose()

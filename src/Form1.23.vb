@@ -17,7 +17,7 @@ Partial Public Class Form1
         ' even, so 271 / 2 = 135.5 gives 136.
         If m_GameTime = 1199 Then
             ch_StaffRoll1_1_Px = CInt((B270 / 2) - 120)
-            ch_StaffRoll1_1_Py = CInt(B480 + 100)
+            ch_StaffRoll1_1_Py = B480 + 100
             ch_StaffRoll1_1_Dx = 0
             ch_StaffRoll1_1_Dy = 0
         End If

@@ -17,7 +17,7 @@ Partial Public Class Form1
                 ' Phase 1 grows the left 80x80 part about a fixed centre. With k = m_GameTime -
                 ' 2210, the size is 4k and the corner is pulled back 2k. At 2229, k = 19 gives 76
                 ' px at offset 2, one step short of the 80 px drawn from 2230.
-                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(CInt((4 * (m_GameTime - 2210))), CInt((4 * (m_GameTime - 2210))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(4 * (m_GameTime - 2210), 4 * (m_GameTime - 2210))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If m_GameTime >= 2230 And m_GameTime <= 2410 Then         '警報演出2
@@ -42,7 +42,7 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 ' Phase 3 reverses phase 1. At 2430, k = 19 leaves a 4 px square at offset 38, and
                 ' nothing is drawn after that frame.
-                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(CInt((80 - (4 * (m_GameTime - 2411)))), CInt((80 - (4 * (m_GameTime - 2411)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(80 - (4 * (m_GameTime - 2411)), 80 - (4 * (m_GameTime - 2411)))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             '＝＝＝＝＝
@@ -52,7 +52,7 @@ Partial Public Class Form1
                 ' The right 160x80 part grows about its own centre, 160 px from the banner's left
                 ' edge. Its width grows twice as fast as its height to keep the 2:1 shape, and it
                 ' is never rotated.
-                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(CInt((8 * (m_GameTime - 2210))), CInt((4 * (m_GameTime - 2210))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 2210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 2210)))), New Size(8 * (m_GameTime - 2210), 4 * (m_GameTime - 2210))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If m_GameTime >= 2230 And m_GameTime <= 2410 Then         '警報演出2
@@ -64,7 +64,7 @@ Partial Public Class Form1
             If m_GameTime >= 2411 And m_GameTime <= 2430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(CInt((160 - (8 * (m_GameTime - 2411)))), CInt((80 - (4 * (m_GameTime - 2411)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 2411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 2411)))), New Size(160 - (8 * (m_GameTime - 2411)), 80 - (4 * (m_GameTime - 2411)))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -80,7 +80,7 @@ Partial Public Class Form1
             If m_GameTime >= 3210 And m_GameTime <= 3229 Then         '警報演出１
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(CInt((4 * (m_GameTime - 3210))), CInt((4 * (m_GameTime - 3210))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (2 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(4 * (m_GameTime - 3210), 4 * (m_GameTime - 3210))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If m_GameTime >= 3230 And m_GameTime <= 3410 Then         '警報演出2
@@ -97,14 +97,14 @@ Partial Public Class Form1
             If m_GameTime >= 3411 And m_GameTime <= 3430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(CInt((80 - (4 * (m_GameTime - 3411)))), CInt((80 - (4 * (m_GameTime - 3411)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + (2 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(80 - (4 * (m_GameTime - 3411)), 80 - (4 * (m_GameTime - 3411)))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             '＝＝＝＝＝
             If m_GameTime >= 3210 And m_GameTime <= 3230 Then         '警報演出１
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(CInt((8 * (m_GameTime - 3210))), CInt((4 * (m_GameTime - 3210))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (4 * (m_GameTime - 3210))), CInt((B480 - 80) / 2 + 40 - (2 * (m_GameTime - 3210)))), New Size(8 * (m_GameTime - 3210), 4 * (m_GameTime - 3210))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If m_GameTime >= 3230 And m_GameTime <= 3410 Then         '警報演出2
@@ -116,7 +116,7 @@ Partial Public Class Form1
             If m_GameTime >= 3411 And m_GameTime <= 3430 Then         '警報演出3
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(CInt((160 - (8 * (m_GameTime - 3411)))), CInt((80 - (4 * (m_GameTime - 3411)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (4 * (m_GameTime - 3411))), CInt((B480 - 80) / 2 + (2 * (m_GameTime - 3411)))), New Size(160 - (8 * (m_GameTime - 3411)), 80 - (4 * (m_GameTime - 3411)))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -135,7 +135,7 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 ' With k = m_GameTime - 3961, the size is 2k and the corner is pulled back k, so
                 ' the square reaches 78 px at 4000 about a fixed centre.
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(CInt((2 * (m_GameTime - 3961))), CInt((2 * (m_GameTime - 3961))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(2 * (m_GameTime - 3961), 2 * (m_GameTime - 3961))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If m_GameTime >= 4001 And m_GameTime <= 4100 Then         'NEXTSTAGE1枚目の演出２
@@ -156,14 +156,14 @@ Partial Public Class Form1
                 ' The width grows 1.2 px per frame, rounded by CInt, from 0 to 119 at frame 4100.
                 ' The full 120x18 source is always used, so the strip is squeezed in rather than
                 ' uncovered.
-                g.DrawImage(PicNextStage1_2.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 88), CInt((B480 - 80) / 2 + 31)), New Size(CInt((1.2 * (m_GameTime - 4001))), CInt((18)))), New Rectangle(New Point(0, 0), New Size(120, 18)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_2.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 88), CInt((B480 - 80) / 2 + 31)), New Size(CInt((1.2 * (m_GameTime - 4001))), 18)), New Rectangle(New Point(0, 0), New Size(120, 18)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             '＝＝＝＝＝
             If m_GameTime >= 3961 And m_GameTime <= 4000 Then         'NEXTSTAGE1枚目の演出１
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(CInt((4 * (m_GameTime - 3961))), CInt((2 * (m_GameTime - 3961))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (m_GameTime - 3961))), CInt((B480 - 80) / 2 + 40 - (1 * (m_GameTime - 3961)))), New Size(4 * (m_GameTime - 3961), 2 * (m_GameTime - 3961))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             ' This right half is drawn after PicNextStage1_2 and covers the strip's whole area.
@@ -189,7 +189,7 @@ Partial Public Class Form1
             g = Graphics.FromImage(CanvasWork)
             ' The banner sits 176 px above the centred position used by the other banners. This
             ' keeps it clear of Img2, which starts 120 px above the centre.
-            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(CInt((2 * (ch_GameOver_Scnt - 41))), CInt((2 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - (1 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(2 * (ch_GameOver_Scnt - 41), 2 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
@@ -207,14 +207,14 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + (1 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(CInt((80 - (2 * (ch_GameOver_Scnt - 141)))), CInt((80 - (2 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + (1 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(80 - (2 * (ch_GameOver_Scnt - 141)), 80 - (2 * (ch_GameOver_Scnt - 141)))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         '＝＝＝＝＝
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(CInt((4 * (ch_GameOver_Scnt - 41))), CInt((2 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 80 - (2 * (ch_GameOver_Scnt - 41))), CInt((B480 - 80) / 2 - 176 + 40 - (1 * (ch_GameOver_Scnt - 41)))), New Size(4 * (ch_GameOver_Scnt - 41), 2 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
@@ -226,7 +226,7 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (2 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(CInt((160 - (4 * (ch_GameOver_Scnt - 141)))), CInt((80 - (2 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + (2 * (ch_GameOver_Scnt - 141))), CInt((B480 - 80) / 2 - 176 + (1 * (ch_GameOver_Scnt - 141)))), New Size(160 - (4 * (ch_GameOver_Scnt - 141)), 80 - (2 * (ch_GameOver_Scnt - 141)))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         'NEXTSTAGEに移行
@@ -236,7 +236,7 @@ Partial Public Class Form1
             ' Img2 grows 8 by 6 px per count about the canvas centre, keeping its 4:3 shape. Count
             ' 80 gives 312x234, the full 320x240 is shown from 81 to 140, and it shrinks back the
             ' same way from 141.
-            g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + 160 - (4 * (ch_GameOver_Scnt - 41))), CInt((B480 - 240) / 2 + 120 - (3 * (ch_GameOver_Scnt - 41)))), New Size(CInt((8 * (ch_GameOver_Scnt - 41))), CInt((6 * (ch_GameOver_Scnt - 41))))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + 160 - (4 * (ch_GameOver_Scnt - 41))), CInt((B480 - 240) / 2 + 120 - (3 * (ch_GameOver_Scnt - 41)))), New Size(8 * (ch_GameOver_Scnt - 41), 6 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
@@ -248,7 +248,7 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + (4 * (ch_GameOver_Scnt - 141))), CInt((B480 - 240) / 2 + (3 * (ch_GameOver_Scnt - 141)))), New Size(CInt((320 - (8 * (ch_GameOver_Scnt - 141)))), CInt((240 - (6 * (ch_GameOver_Scnt - 141)))))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(Img2, New Rectangle(New Point(CInt((B270 - 320) / 2 + (4 * (ch_GameOver_Scnt - 141))), CInt((B480 - 240) / 2 + (3 * (ch_GameOver_Scnt - 141)))), New Size(320 - (8 * (ch_GameOver_Scnt - 141)), 240 - (6 * (ch_GameOver_Scnt - 141)))), New Rectangle(New Point(0, 0), New Size(320, 240)), GraphicsUnit.Pixel)
             g.Dispose()
         End If
         ' This method never advances ch_GameOver_Scnt; it only restarts it. Once the count passes

@@ -271,23 +271,23 @@ Partial Public Class Form1
         ' m_Suu must be 0..79. A slot that is still active is left untouched, so a wave only
         ' refills finished slots. Dr is set only when No is 1, and Dx and Dy start at 0.
         If ch_Jiki1_1_Shot1_7_Active(m_Suu) = 0 Then
-            ch_Jiki1_1_Shot1_7_Px(m_Suu) = CType(ch_Jiki1_1_Px + 10, Integer)
-            ch_Jiki1_1_Shot1_7_Py(m_Suu) = CType(ch_Jiki1_1_Py + 15, Integer)
+            ch_Jiki1_1_Shot1_7_Px(m_Suu) = ch_Jiki1_1_Px + 10
+            ch_Jiki1_1_Shot1_7_Py(m_Suu) = ch_Jiki1_1_Py + 15
             ch_Jiki1_1_Shot1_7_Dx(m_Suu) = 0
             ch_Jiki1_1_Shot1_7_Dy(m_Suu) = 0
             ch_Jiki1_1_Shot1_7_Drt(m_Suu) = 0
             If ch_Jiki1_1_Shot1_7_No = 1 Then
                 '方向制御
-                If (m_Suu >= 0 And m_Suu <= 7) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 0)) * Math.PI / 180, Double)
-                If (m_Suu >= 8 And m_Suu <= 15) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 8)) * Math.PI / 180, Double) + (10 * Math.PI / 180)
-                If (m_Suu >= 16 And m_Suu <= 23) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 16)) * Math.PI / 180, Double) + (20 * Math.PI / 180)
-                If (m_Suu >= 24 And m_Suu <= 31) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 24)) * Math.PI / 180, Double) + (30 * Math.PI / 180)
-                If (m_Suu >= 32 And m_Suu <= 39) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 32)) * Math.PI / 180, Double) + (40 * Math.PI / 180)
-                If (m_Suu >= 40 And m_Suu <= 47) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 40)) * Math.PI / 180, Double) + (50 * Math.PI / 180)
-                If (m_Suu >= 48 And m_Suu <= 55) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 48)) * Math.PI / 180, Double) + (60 * Math.PI / 180)
-                If (m_Suu >= 56 And m_Suu <= 63) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 56)) * Math.PI / 180, Double) + (70 * Math.PI / 180)
-                If (m_Suu >= 64 And m_Suu <= 71) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 64)) * Math.PI / 180, Double) + (80 * Math.PI / 180)
-                If (m_Suu >= 72 And m_Suu <= ch_Jiki1_1_Shot1_7_MAX) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = CType((45 * (m_Suu - 72)) * Math.PI / 180, Double) + (90 * Math.PI / 180)
+                If (m_Suu >= 0 And m_Suu <= 7) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 0)) * Math.PI / 180
+                If (m_Suu >= 8 And m_Suu <= 15) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 8)) * Math.PI / 180 + (10 * Math.PI / 180)
+                If (m_Suu >= 16 And m_Suu <= 23) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 16)) * Math.PI / 180 + (20 * Math.PI / 180)
+                If (m_Suu >= 24 And m_Suu <= 31) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 24)) * Math.PI / 180 + (30 * Math.PI / 180)
+                If (m_Suu >= 32 And m_Suu <= 39) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 32)) * Math.PI / 180 + (40 * Math.PI / 180)
+                If (m_Suu >= 40 And m_Suu <= 47) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 40)) * Math.PI / 180 + (50 * Math.PI / 180)
+                If (m_Suu >= 48 And m_Suu <= 55) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 48)) * Math.PI / 180 + (60 * Math.PI / 180)
+                If (m_Suu >= 56 And m_Suu <= 63) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 56)) * Math.PI / 180 + (70 * Math.PI / 180)
+                If (m_Suu >= 64 And m_Suu <= 71) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 64)) * Math.PI / 180 + (80 * Math.PI / 180)
+                If (m_Suu >= 72 And m_Suu <= ch_Jiki1_1_Shot1_7_MAX) Then ch_Jiki1_1_Shot1_7_Dr(m_Suu) = (45 * (m_Suu - 72)) * Math.PI / 180 + (90 * Math.PI / 180)
             End If
 
             ch_Jiki1_1_Shot1_7_Stf(m_Suu) = 1

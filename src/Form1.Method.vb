@@ -187,8 +187,8 @@ Partial Public Class Form1
         ' A slot that is still in flight is left alone, so a wave never restarts a live bullet.
         If ch_Teki1_1_54_St3_V100_En_Val0_0_1_active(Kazu1) = 0 Then
             ' The spawn point is 130 to the right of and 50 above element 54's position.
-            ch_Teki1_1_54_St3_V100_En_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Px(54) + 10 + 120)
-            ch_Teki1_1_54_St3_V100_En_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Py(54) + 10 - 60)
+            ch_Teki1_1_54_St3_V100_En_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(54) + 10 + 120
+            ch_Teki1_1_54_St3_V100_En_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(54) + 10 - 60
             ' Every slot moves at speed 8 on both axes.
             If Kazu1 >= 0 And Kazu1 <= 99 Then
                 ch_Teki1_1_54_St3_V100_En_Val0_0_1_dx(Kazu1) = 8
