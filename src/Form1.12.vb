@@ -63,28 +63,28 @@ Partial Public Class Form1
                     ' (105,300), Atan2(-200,0) is -pi/2, and adding pi gives pi/2, which is
                     ' straight down at the player. The bullet centre is x+5,y+5 and the player
                     ' centre is Px+25,Py+30.
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0)) * Math.PI / 180 + (-0.6108652381980153) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0)) * Math.PI / 180 + (-0.6108652381980153) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 8 And Kazu1 <= 14) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 8)) * Math.PI / 180 + (-0.5235987755982988) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 8)) * Math.PI / 180 + (-0.5235987755982988) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 15 And Kazu1 <= 20) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 15)) * Math.PI / 180 + (-0.4363323129985824) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 15)) * Math.PI / 180 + (-0.4363323129985824) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 21 And Kazu1 <= 25) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 21)) * Math.PI / 180 + (-0.3490658503988659) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 21)) * Math.PI / 180 + (-0.3490658503988659) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 26 And Kazu1 <= 29) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 26)) * Math.PI / 180 + (-0.2617993877991494) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 26)) * Math.PI / 180 + (-0.2617993877991494) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 30 And Kazu1 <= 32) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 30)) * Math.PI / 180 + (-0.17453292519943295) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 30)) * Math.PI / 180 + (-0.17453292519943295) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 33 And Kazu1 <= 34) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 33)) * Math.PI / 180 + (-0.08726646259971647) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 33)) * Math.PI / 180 + (-0.08726646259971647) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
                 If (Kazu1 >= 35) Then
-                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 35)) * Math.PI / 180 + (-0.0) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 35)) * Math.PI / 180 + (-0.0) + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
                 End If
             End If
             ch_Teki1_1_V8_1_Val0_0_0_drt(Kazu0, Kazu1) = 0
@@ -291,13 +291,13 @@ Partial Public Class Form1
             If (Kazu1 >= 0 And Kazu1 <= 35) Then
                 ' 36 bullets 10 degrees apart make a full 360 degree ring. Slot 0 has offset 0, so
                 ' it heads straight at the player from the spawn point.
-                ch_Teki1_1_V36_En_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0) * Math.PI / 180) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                ch_Teki1_1_V36_En_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0) * Math.PI / 180) + Math.PI + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
             End If
 
             If (Kazu1 >= 36 And Kazu1 <= 71) Then
                 ' The second ring is aimed again at count 20, so it follows where the player has
                 ' moved since the first ring.
-                ch_Teki1_1_V36_En_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 36) * Math.PI / 180) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                ch_Teki1_1_V36_En_Val0_0_0_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 36) * Math.PI / 180) + Math.PI + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
             End If
 
             ch_Teki1_1_V36_En_Val0_0_0_drt(Kazu0, Kazu1) = 0
@@ -433,11 +433,11 @@ Partial Public Class Form1
 
 
             If (Kazu1 >= 0 And Kazu1 <= 35) Then
-                ch_Teki1_1_V36_En_Val0_0_1_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0) * Math.PI / 180) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                ch_Teki1_1_V36_En_Val0_0_1_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 0) * Math.PI / 180) + Math.PI + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
             End If
 
             If (Kazu1 >= 36 And Kazu1 <= 71) Then
-                ch_Teki1_1_V36_En_Val0_0_1_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 36) * Math.PI / 180) + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
+                ch_Teki1_1_V36_En_Val0_0_1_dr(Kazu0, Kazu1) = ((10 * (Kazu1 - 36) * Math.PI / 180) + Math.PI + Math.Atan2((ch_Teki1_1_V36_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V36_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25)))
             End If
 
             ch_Teki1_1_V36_En_Val0_0_1_drt(Kazu0, Kazu1) = 0

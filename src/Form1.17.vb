@@ -314,7 +314,7 @@ Partial Public Class Form1
                     ' Dr is in radians. The extra 90 degrees turns the upward-drawn sprite onto
                     ' that heading. The centre x of Px + 15 is the middle of the 60-px sprite
                     ' drawn at Px - 15.
-                    MyMatrix.RotateAt(CSng(90 + ch_Jiki1_1_Shot1_1_Dr(i) * 180 / 3.141592653589793#), New Point(ch_Jiki1_1_Shot1_1_Px(i) - 15 + 30, ch_Jiki1_1_Shot1_1_Py(i) + 50)) '回転の中心座標を指定
+                    MyMatrix.RotateAt(CSng(90 + ch_Jiki1_1_Shot1_1_Dr(i) * 180 / Math.PI), New Point(ch_Jiki1_1_Shot1_1_Px(i) - 15 + 30, ch_Jiki1_1_Shot1_1_Py(i) + 50)) '回転の中心座標を指定
                     g = System.Drawing.Graphics.FromImage(CanvasWork)
                     ' This transform also applies to the hit sparks drawn through g. The muzzle
                     ' flash uses a separate Graphics, so it is never rotated.

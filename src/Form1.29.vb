@@ -72,7 +72,7 @@ Partial Public Class Form1
 
                 '主要な演算の数学関数はすべてラジアンで動作する為に
                 'メーターの針の角度はラジアンで計算する
-                g.DrawLine(penEllipse1, 33, 53, CSng(33 + 25 * Cos((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)), CSng(53 + 25 * Sin((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * 3.141592653589793 / 180)))
+                g.DrawLine(penEllipse1, 33, 53, CSng(33 + 25 * Cos((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(53 + 25 * Sin((270 * Math.PI / 180) + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
 
                 '「JIKI LIFE」の文字列を描く
                 Dim myFont0 As System.Drawing.Font = New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
