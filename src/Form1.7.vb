@@ -229,9 +229,8 @@ Partial Public Class Form1
     ''' argument makes Next throw. The start 500 above the view keeps it hidden until it moves in.
     ''' </summary>
     Public Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
-        Dim i_Random As Random = m_Teki1_1_Random
         If (ch_Teki1_1_Active(ti1_1) = 0) Then
-            ch_Teki1_1_Px(ti1_1) = i_Random.Next(B270 - 30)
+            ch_Teki1_1_Px(ti1_1) = m_Teki1_1_Random.Next(B270 - 30)
             ch_Teki1_1_Py(ti1_1) = -500
             ch_Teki1_1_Dx(ti1_1) = ADD_DX
             ch_Teki1_1_Dy(ti1_1) = ADD_DY
