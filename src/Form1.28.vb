@@ -669,8 +669,7 @@ Partial Public Class Form1
                     ' Each Graphics.FromImage call returns a new Graphics, so this rotation
                     ' applies only to this one draw. The strip drawn afterwards comes from a fresh
                     ' Graphics and is not rotated.
-                    Using gr_CGOA As Graphics = Graphics.FromImage(CanvasWork)
-                    With gr_CGOA
+                    With Graphics.FromImage(CanvasWork)
 
                         .Transform = matrix_Sgame
                         .DrawImage(PicGameOver1_1.Image, New Rectangle(New Point(ch_GameOver1_1_Px,
@@ -683,8 +682,8 @@ Partial Public Class Form1
                                                                                80)),
                                                          GraphicsUnit.Pixel)
 
+                        .Dispose()
                     End With
-                    End Using
 
                 End If
 
@@ -771,8 +770,7 @@ Partial Public Class Form1
                 ' the 80 px icon, counted from 3230.
                 matrix_Sto.RotateAt(CInt((4) * (m_GameTime - 3230) * PI / 180 * 180 / PI), New Point(CInt(((B270 - 240) / 2) + 40), CInt(((B480 - 80) / 2) + 40)))
 
-                Using gr_Sto As Graphics = Graphics.FromImage(CanvasWork)
-                With gr_Sto
+                With Graphics.FromImage(CanvasWork)
 
                     .Transform = matrix_Sto
                     .DrawImage(PicThankYou1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2),
@@ -785,8 +783,8 @@ Partial Public Class Form1
                                                                             80))),
                                                                    GraphicsUnit.Pixel)
 
+                    .Dispose()
                 End With
-                End Using
 
             End If
 
