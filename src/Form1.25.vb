@@ -388,11 +388,10 @@ Partial Public Class Form1
         ' ((B270 - 240) / 2, (B480 - 80) / 2). Source columns 0..79 are the square that spins;
         ' columns 80..239 stay level.
         If (m_Back_No >= 1) And (m_Back_No <= 3) Then
-            Dim gBanner As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
             ' Growth keeps each part centred. At k = 10 the square is 40x40 with its corner 20
             ' left and 20 up from its centre.
             If (m_GameTime >= 210) And (m_GameTime <= 229) Then
-                gBanner.DrawImage(Me.PicGameStart1_1.Image,
+                DrawImageOnCanvas(CanvasWork, Me.PicGameStart1_1.Image,
                      New System.Drawing.Rectangle(New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 40 - 2 * (m_GameTime - 210)),
                                                                       CInt((Me.B480 - 80) / 2 + 40 - 2 * (m_GameTime - 210))),
                                New System.Drawing.Size(4 * (m_GameTime - 210), 4 * (m_GameTime - 210))),
@@ -408,9 +407,9 @@ Partial Public Class Form1
                 ' centre: its left edge + 40 and top + 40.
                 matrix.RotateAt(CInt(4 * (m_GameTime - 230) * Math.PI / 180 * 180 / Math.PI),
                                 New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 40), CInt((Me.B480 - 80) / 2 + 40)))
-                ' The square gets its own Graphics from FromImage, so the rotation set on g
-                ' affects only the square drawn below. The other banner parts, drawn through
-                ' gBanner, and any later drawing on CanvasWork are never rotated.
+                ' Each banner draw gets its own Graphics from FromImage, so the rotation set on g
+                ' affects only the square drawn below. The other banner parts and any later
+                ' drawing on CanvasWork are never rotated.
                 Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 g.Transform = matrix
                 g.DrawImage(Me.PicGameStart1_1.Image,
@@ -426,7 +425,7 @@ Partial Public Class Form1
 
             ' The shrink ends at 4x4 on frame 430, not at zero; the level part ends at 8x4.
             If (m_GameTime >= 411) And (m_GameTime <= 430) Then
-                gBanner.DrawImage(Me.PicGameStart1_1.Image,
+                DrawImageOnCanvas(CanvasWork, Me.PicGameStart1_1.Image,
                  New System.Drawing.Rectangle(New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 2 * (m_GameTime - 411)), CInt((Me.B480 - 80) / 2 + 2 * (m_GameTime - 411))),
                            New System.Drawing.Size(80 - 4 * (m_GameTime - 411), 80 - 4 * (m_GameTime - 411))),
                            New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(80, 80)),
@@ -434,7 +433,7 @@ Partial Public Class Form1
             End If
 
             If (m_GameTime >= 210) And (m_GameTime <= 229) Then
-                gBanner.DrawImage(
+                DrawImageOnCanvas(CanvasWork,
                      Me.PicGameStart1_1.Image,
                      New System.Drawing.Rectangle(New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 80 + 80 - 4 * (m_GameTime - 210)),
                                                                       CInt((Me.B480 - 80) / 2 + 40 - 2 * (m_GameTime - 210))),
@@ -446,7 +445,7 @@ Partial Public Class Form1
             ' The level part is drawn after the spinning square. The square's corners swing about
             ' 57 pixels out from its centre, past the seam at +40, and this draw paints over them.
             If (m_GameTime >= 230) And (m_GameTime <= 410) Then
-                gBanner.DrawImage(Me.PicGameStart1_1.Image,
+                DrawImageOnCanvas(CanvasWork, Me.PicGameStart1_1.Image,
                            New System.Drawing.Rectangle(New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 80),
                                                                                   CInt((Me.B480 - 80) / 2)),
                                                         New System.Drawing.Size(160, 80)),
@@ -455,14 +454,13 @@ Partial Public Class Form1
             End If
 
             If (m_GameTime >= 411) And (m_GameTime <= 430) Then
-                gBanner.DrawImage(Me.PicGameStart1_1.Image,
+                DrawImageOnCanvas(CanvasWork, Me.PicGameStart1_1.Image,
                  New System.Drawing.Rectangle(New System.Drawing.Point(CInt((Me.B270 - 240) / 2 + 80 + 4 * (m_GameTime - 411)), CInt((Me.B480 - 80) / 2 + 2 * (m_GameTime - 411))),
                            New System.Drawing.Size(160 - 8 * (m_GameTime - 411), 80 - 4 * (m_GameTime - 411))),
                            New System.Drawing.Rectangle(New System.Drawing.Point(80, 0), New System.Drawing.Size(160, 80)),
                            System.Drawing.GraphicsUnit.Pixel)
             End If
 
-            gBanner.Dispose()
         End If
     End Sub
 

@@ -249,12 +249,12 @@ Partial Public Class Form1
     End Sub
     'タイトル描写
     Sub Draw_Title1_1_1(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         'Back1
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
 
             If m_GameTime >= 0 And m_GameTime <= 200 Then
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'フィールド[CanvasWork]を黒で塗りつぶす
                 g.FillRectangle(Brushes.Black, 0, 0, B270, B480)
 
@@ -282,12 +282,14 @@ Partial Public Class Form1
                         g.DrawImage(PicTitle01.Image, 0, 0, B270, B480)
                     End If
                 End If
+                g.Dispose()
             End If
         End If
         'Back2
         If m_Back_No = 0 Or m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
 
             If m_GameTime >= 0 And m_GameTime <= 200 Then
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'フィールド[CanvasWork]を黒で塗りつぶす
                 g.FillRectangle(Brushes.Black, 0, 0, B270, B480)
 
@@ -307,9 +309,9 @@ Partial Public Class Form1
                         g.DrawImage(PicTitle01.Image, 0, 0, B270, B480)
                     End If
                 End If
+                g.Dispose()
             End If
         End If
-        g.Dispose()
     End Sub
     ''' <summary>
     ''' Runs once per tick. All moves and firing happen after the frame is handed to PicOnScreen1,
